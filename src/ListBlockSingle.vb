@@ -1,0 +1,134 @@
+''' <summary>
+''' Shows a single order as a one-row line: number, code and arguments 1 to 17.
+''' </summary>
+Public Class ListBlockSingle
+
+
+    Private ParentOrder As Order
+
+    ''' <summary>
+    ''' The labels are filled once here, so later changes to the order do not show until a new block
+    ''' is built.
+    ''' </summary>
+    Public Sub New(ByVal Parent As Order)
+        InitializeComponent()
+
+        ParentOrder = Parent
+        Me.lblNumber.Text = ParentOrder.OrderNumber
+        Me.lblOrderCode.Text = ParentOrder.OrderCode
+
+        ' + Arguments
+        Dim CurrentIndex As Short
+        For CurrentIndex = 1 To 17
+            ' Each label is found by its name, lblArgument1 to lblArgument17.
+            Controls.Find("lblArgument" & CurrentIndex, True)(0).Text = Me.ParentOrder.Arguments(CurrentIndex)
+        Next
+
+    End Sub
+
+
+    Private Sub ListBlock_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown, tblListBlockSingle.MouseDown, lblOrderCode.MouseDown, lblArgument1.MouseDown, lblArgument2.MouseDown, lblArgument3.MouseDown, lblArgument4.MouseDown, lblArgument5.MouseDown, lblArgument6.MouseDown, lblArgument7.MouseDown, lblArgument8.MouseDown, lblArgument9.MouseDown, lblArgument10.MouseDown, lblArgument11.MouseDown, lblArgument12.MouseDown, lblArgument13.MouseDown, lblArgument14.MouseDown, lblArgument15.MouseDown, lblArgument16.MouseDown, lblArgument17.MouseDown
+        Dim CurrentOrder As Order
+        ' A right-click on an order that is already selected keeps the whole selection, so the
+        ' context menu acts on all selected orders. A right-click on an unselected order falls
+        ' through and selects it alone.
+        If (e.Button = Windows.Forms.MouseButtons.Right) And Helper.SelectedOrders.Contains(Me.ParentOrder) Then
+            Exit Sub
+        End If
+
+        ' This is an exact match, so Ctrl+Shift counts as a plain click and replaces the
+        ' selection.
+        If Control.ModifierKeys = Keys.Control Then
+            If Helper.SelectedOrders.Contains(Me.ParentOrder) Then
+                Helper.SelectedOrders.Remove(Me.ParentOrder)
+                Me.ParentOrder.Selected = False
+            Else
+                Helper.SelectedOrders.Add(Me.ParentOrder)
+                Me.ParentOrder.Selected = True
+            End If
+        Else
+            ' The flags are cleared before the list is emptied; otherwise the old orders would
+            ' still be marked Selected.
+            For Each CurrentOrder In Helper.SelectedOrders
+                CurrentOrder.Selected = False
+            Next
+            Helper.SelectedOrders.Clear()
+
+            Me.ParentOrder.Selected = True
+            Helper.SelectedOrders.Add(Me.ParentOrder)
+        End If
+    End Sub
+
+    Private Sub ListBlock_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tblListBlockSingle.DoubleClick, lblNumber.DoubleClick, lblArgument1.DoubleClick, lblArgument2.DoubleClick, lblArgument3.DoubleClick, lblArgument4.DoubleClick, lblArgument5.DoubleClick, lblArgument6.DoubleClick, lblArgument7.DoubleClick, lblArgument8.DoubleClick, lblArgument9.DoubleClick, lblArgument10.DoubleClick, lblArgument11.DoubleClick, lblArgument12.DoubleClick, lblArgument13.DoubleClick, lblArgument14.DoubleClick, lblArgument15.DoubleClick, lblArgument16.DoubleClick, lblArgument17.DoubleClick
+        Me.ParentOrder.ParentSheet.Index = Me.ParentOrder.ParentSheet.Orders.IndexOf(Me.ParentOrder)
+    End Sub
+
+
+    ''' <summary>
+    ''' Only the number label starts a drag, and it is not wired to the selection handler, so
+    ''' dragging does not change the selection.
+    ''' </summary>
+    Private Sub ListBlock_DragStart(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblNumber.MouseDown
+        sender.DoDragDrop(Me.ParentOrder, DragDropEffects.Move)
+        Helper.Dragging = True
+    End Sub
+
+    Private Sub ListBlock_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MyBase.DragEnter, tblListBlockSingle.DragEnter, lblNumber.DragEnter, lblOrderCode.DragEnter, lblArgument1.DragEnter, lblArgument2.DragEnter, lblArgument3.DragEnter, lblArgument4.DragEnter, lblArgument5.DragEnter, lblArgument6.DragEnter, lblArgument7.DragEnter, lblArgument8.DragEnter, lblArgument9.DragEnter, lblArgument10.DragEnter, lblArgument11.DragEnter, lblArgument12.DragEnter, lblArgument13.DragEnter, lblArgument14.DragEnter, lblArgument15.DragEnter, lblArgument16.DragEnter, lblArgument17.DragEnter
+        If Helper.Dragging Then
+            If e.Data.GetData(GetType(Order)).GetType Is GetType(Order) Then e.Effect = DragDropEffects.Move
+        End If
+    End Sub
+
+    Private Sub ListBlock_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MyBase.DragDrop, tblListBlockSingle.DragDrop, lblNumber.DragDrop, lblOrderCode.DragDrop, lblArgument1.DragDrop, lblArgument2.DragDrop, lblArgument3.DragDrop, lblArgument4.DragDrop, lblArgument5.DragDrop, lblArgument6.DragDrop, lblArgument7.DragDrop, lblArgument8.DragDrop, lblArgument9.DragDrop, lblArgument10.DragDrop, lblArgument11.DragDrop, lblArgument12.DragDrop, lblArgument13.DragDrop, lblArgument14.DragDrop, lblArgument15.DragDrop, lblArgument16.DragDrop, lblArgument17.DragDrop
+        If Helper.Dragging Then
+            Dim Order As Order = e.Data.GetData(GetType(Order))
+            ParentOrder.ParentSheet.MoveOrderTo(Order, ParentOrder)
+            ParentOrder.ParentSheet.HasChanges = True
+            Helper.Dragging = False
+        End If
+    End Sub
+
+
+    Private Sub InsertNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mitInsertNew.Click
+        ' Inserting at this order's own index puts the new order in front of it.
+        ParentOrder.ParentSheet.Insert(ParentOrder.ParentSheet.Orders.IndexOf(ParentOrder))
+        ParentOrder.ParentSheet.Renumber()
+    End Sub
+
+    Private Sub InsertCopied_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mitInsertCopied.Click
+        Dim CurrentOrder As Order
+        For Each CurrentOrder In Helper.Clipboard
+            ' The pasted orders are assigned to this sheet before they join its list.
+            CurrentOrder.ParentSheet = ParentOrder.ParentSheet
+        Next
+        ParentOrder.ParentSheet.Orders.InsertRange(ParentOrder.ParentSheet.Orders.IndexOf(ParentOrder), Helper.Clipboard)
+        ParentOrder.ParentSheet.Renumber()
+        ' This order has moved back by the number pasted, so its index is read again: at 5 with 3
+        ' pasted, it becomes 8.
+        ParentOrder.ParentSheet.Index = ParentOrder.ParentSheet.Orders.IndexOf(ParentOrder)
+        ' Clearing the clipboard stops the same instances from being inserted twice.
+        Helper.Clipboard.Clear()
+    End Sub
+
+    Private Sub Remove_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mitRemove.Click
+        ParentOrder.ParentSheet.Remove(ParentOrder.ParentSheet.Orders.IndexOf(ParentOrder))
+    End Sub
+
+    Private Sub Copy_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mitCopy.Click
+        Dim CurrentOrder, TempOrder As Order
+        ' The clipboard is not cleared here, so repeated copies add up until the next paste.
+        For Each CurrentOrder In Helper.SelectedOrders
+            TempOrder = CurrentOrder.Clone
+            Helper.Clipboard.Add(TempOrder)
+        Next
+    End Sub
+
+    Private Sub ContextMenu_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cmsOrderList.Opening
+        ' Insert Copied is offered only when the clipboard holds at least one order.
+        If Helper.Clipboard.Count > 0 Then
+            mitInsertCopied.Enabled = True
+        Else
+            mitInsertCopied.Enabled = False
+        End If
+    End Sub
+End Class

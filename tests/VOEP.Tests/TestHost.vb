@@ -1,0 +1,143 @@
+Imports System.IO
+Imports System.Linq
+
+''' <summary>
+''' Runs the program's own windows inside a test. Each test starts with fresh databases and settings
+''' in a temporary folder; the modal windows that the program opens are answered, in turn, by the
+''' answers the test gives to Run, from a timer on the test's thread.
+''' </summary>
+Friend Module TestHost
+
+    ''' <summary>
+    ''' The texts of the message boxes answered during the last Run.
+    ''' </summary>
+    Public ReadOnly Messages As New List(Of String)
+
+    Private ReadOnly Answers As New Queue(Of Func(Of Form, Boolean))
+    Private ReadOnly Handled As New HashSet(Of Form)
+    Private ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "voep-tests-" & Guid.NewGuid.ToString("N"))
+
+    Public ReadOnly Property Settings() As Global.VOEP.My.MySettings
+        Get
+            Return Global.VOEP.My.MySettings.Default
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' A new data folder (the databases are made from their scripts on first use) and default
+    ''' settings, with the disclaimer already agreed to.
+    ''' </summary>
+    Public Function Fresh() As String
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(Root, "settings"))
+        Dim Folder As String = Path.Combine(Root, Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Folder)
+        AppDomain.CurrentDomain.SetData("DataDirectory", Folder)
+        Settings.Reset()
+        Settings.DisclaimerAgreed = True
+        Helper.SelectedOrders.Clear()
+        Helper.Clipboard.Clear()
+        Helper.IndexTable.Clear()
+        Return Folder
+    End Function
+
+    ''' <summary>
+    ''' Starts the main window as the program does, which fills the reference tables.
+    ''' </summary>
+    Public Function StartProgram(ParamArray Answers() As Func(Of Form, Boolean)) As MDIParent
+        Dim MainWindow As New MDIParent
+        Run(Sub() MainWindow.Show(), Answers)
+        Return MainWindow
+    End Function
+
+    ''' <summary>
+    ''' Fresh data, the main window started, and a new sheet of the given order count in its editor.
+    ''' </summary>
+    Public Function NewSheetWindow(ByVal OrderCount As Integer, Optional ByVal Turn As Integer = 1) As Main
+        Fresh()
+        Settings.DefaultOrders = OrderCount
+        Settings.LatestTurn = Turn - 1
+        Dim MainWindow As MDIParent = StartProgram()
+        Run(Sub() MainWindow.mitNew.PerformClick(), OnForm(Of NewSheet)(Sub(Dialog) Dialog.butOK.PerformClick()))
+        Return CType(MainWindow.ActiveMdiChild, Main)
+    End Function
+
+    ''' <summary>
+    ''' Runs the action, answering the modal windows it opens with the answers in turn. A message box
+    ''' that no answer is left for gets OK; any other window, Cancel.
+    ''' </summary>
+    Public Sub Run(ByVal Action As Action, ParamArray Answers() As Func(Of Form, Boolean))
+        Messages.Clear()
+        Handled.Clear()
+        TestHost.Answers.Clear()
+        For Each Answer In Answers
+            TestHost.Answers.Enqueue(Answer)
+        Next
+        Dim Ticker As New Timer With {.Interval = 50}
+        AddHandler Ticker.Tick, AddressOf AnswerModal
+        Ticker.Start()
+        Try
+            Action()
+            For i As Integer = 1 To 5
+                Application.DoEvents()
+            Next
+        Finally
+            Ticker.Stop()
+            Ticker.Dispose()
+        End Try
+        Assert.True(TestHost.Answers.Count = 0, TestHost.Answers.Count & " answer(s) not used; messages: " & String.Join(" | ", Messages))
+    End Sub
+
+    Private Sub AnswerModal(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Top As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not Handled.Contains(f))
+        If Top Is Nothing Then Return
+        If Answers.Count > 0 Then
+            Handled.Add(Top)
+            If Answers.Peek()(Top) Then
+                Answers.Dequeue()
+            Else
+                Handled.Remove(Top)
+            End If
+        Else
+            Handled.Add(Top)
+            If IsMessageBox(Top) Then
+                Messages.Add(MessageText(Top))
+                Top.DialogResult = DialogResult.OK
+            Else
+                Messages.Add("unexpected window: " & Top.GetType.Name)
+                Top.DialogResult = DialogResult.Cancel
+            End If
+        End If
+    End Sub
+
+    Private Function IsMessageBox(ByVal Window As Form) As Boolean
+        Return Window.GetType.Name = "MessageBoxForm"
+    End Function
+
+    Private Function MessageText(ByVal Window As Form) As String
+        Return CStr(Window.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Window))
+    End Function
+
+    ''' <summary>
+    ''' Answers the next message box with the given button, keeping its text in Messages.
+    ''' </summary>
+    Public Function Reply(ByVal Result As DialogResult) As Func(Of Form, Boolean)
+        Return Function(Window As Form)
+                   If Not IsMessageBox(Window) Then Return False
+                   Messages.Add(MessageText(Window))
+                   Window.DialogResult = Result
+                   Return True
+               End Function
+    End Function
+
+    ''' <summary>
+    ''' Works the next window of type T, for instance filling it and pressing its OK button.
+    ''' </summary>
+    Public Function OnForm(Of T As Form)(ByVal Work As Action(Of T)) As Func(Of Form, Boolean)
+        Return Function(Window As Form)
+                   If Not TypeOf Window Is T Then Return False
+                   Work(CType(Window, T))
+                   Return True
+               End Function
+    End Function
+
+End Module
