@@ -433,7 +433,7 @@ Partial Class MDIParent
         '
         Me.sblTech.AutoSize = False
         Me.sblTech.Name = "sblTech"
-        Me.sblTech.Size = New System.Drawing.Size(90, 17)
+        Me.sblTech.Size = New System.Drawing.Size(120, 17)
         Me.sblTech.Text = "Tech: --"
         Me.sblTech.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '

@@ -206,7 +206,7 @@ Public Class MDIParent
         ' The key is sent only while a sheet form is active, so it reaches that form's focused
         ' control.
         If Not activeChild Is Nothing Then
-            SendKeys.Send(Keys.Alt Or Keys.R)
+            SendKeys.Send("%r")
         End If
     End Sub
 

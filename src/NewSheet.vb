@@ -116,8 +116,8 @@ Public Class NewSheet
             Dim Sheet() = CountriesTable.Select("Country = '" & cboCountry.Text & "'"), SheetName As String = Sheet(0)(2), Filter As String
 
             ' Sheet name is the country's third column, the game padded to three digits, "TP",
-            ' then the turn padded to two digits. For example game 7, turn 3 gives the prefix plus
-            ' "007TP03". Turns of 100 or more get no padding.
+            ' then the turn padded to three digits, as OrderSheet names the sheet's table. For example
+            ' game 7, turn 3 gives the prefix plus "007TP003".
             If updGame.Value < 100 Then
                 SheetName &= "0"
             End If
@@ -127,6 +127,10 @@ Public Class NewSheet
             End If
 
             SheetName &= updGame.Value & "TP"
+
+            If updTurn.Value < 100 Then
+                SheetName &= "0"
+            End If
 
             If updTurn.Value < 10 Then
                 SheetName &= "0"

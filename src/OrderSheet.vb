@@ -512,8 +512,11 @@ Public Class OrderSheet
         Index = Orders.Count - 1
     End Sub
 
+    ''' <summary>
+    ''' Number counts from 1, as the position box shows it, and Index from 0.
+    ''' </summary>
     Public Sub MoveTo(ByVal Number As Short)
-        Index = Number
+        Index = Number - 1
     End Sub
 
     ''' <summary>

@@ -35,7 +35,7 @@ Namespace Global.System.Data.OleDb
             Inner.ConnectionString = "Data Source=" & DataSource & ";Version=3"
             Inner.Open()
             If Missing Then
-                Dim Script As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Path.GetFileNameWithoutExtension(DataSource) & ".sql")
+                Dim Script As String = Path.Combine(Path.GetDirectoryName(GetType(OleDbConnection).Assembly.Location), Path.GetFileNameWithoutExtension(DataSource) & ".sql")
                 If File.Exists(Script) Then
                     Using Command As SqliteCommand = Inner.CreateCommand
                         Command.CommandText = File.ReadAllText(Script)

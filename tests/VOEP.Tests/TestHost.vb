@@ -140,4 +140,60 @@ Friend Module TestHost
                End Function
     End Function
 
+    ''' <summary>
+    ''' Answers the next file dialog with the given path, as if typed into its file name box.
+    ''' </summary>
+    Public Function ChooseFile(ByVal FilePath As String) As Func(Of Form, Boolean)
+        Return Function(Window As Form)
+                   Dim NameBox As ComboBox = AllControls(Window).OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                   If Window.GetType.Name <> "DialogForm" OrElse NameBox Is Nothing Then Return False
+                   NameBox.Text = FilePath
+                   AllControls(Window).OfType(Of Button).First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
+                   Return True
+               End Function
+    End Function
+
+    ''' <summary>
+    ''' Answers the next input box with the given text and OK.
+    ''' </summary>
+    Public Function EnterText(ByVal Value As String) As Func(Of Form, Boolean)
+        Return Function(Window As Form)
+                   Dim Box As TextBox = AllControls(Window).OfType(Of TextBox).FirstOrDefault
+                   If Box Is Nothing OrElse Window.GetType IsNot GetType(Form) Then Return False
+                   Box.Text = Value
+                   AllControls(Window).OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                   Return True
+               End Function
+    End Function
+
+    Public Function AllControls(ByVal Parent As Control) As IEnumerable(Of Control)
+        Return Parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
+
+    ''' <summary>
+    ''' The editor's order block, single or double.
+    ''' </summary>
+    Public Function Block(ByVal Editor As Main) As UserControl
+        Return Editor.Controls.OfType(Of UserControl).First(Function(c) TypeOf c Is EditBlockSingle OrElse TypeOf c Is EditBlockDouble)
+    End Function
+
+    ''' <summary>
+    ''' Types a value into a field of the editor's order block ("cboOrder", "cboControl1" …) and
+    ''' leaves it, which checks it.
+    ''' </summary>
+    Public Sub TypeInto(ByVal Editor As Main, ByVal Field As String, ByVal Value As String, ParamArray Answers() As Func(Of Form, Boolean))
+        Dim Box As Control = Block(Editor).Controls.Find(Field, True)(0)
+        Run(Sub()
+                Box.Text = Value
+                Block(Editor).ValidateChildren()
+            End Sub, Answers)
+    End Sub
+
+    ''' <summary>
+    ''' Raises a protected event method of a control, such as OnKeyUp or OnDoubleClick.
+    ''' </summary>
+    Public Sub Raise(ByVal Target As Control, ByVal Method As String, ByVal Args As EventArgs)
+        Target.GetType.GetMethod(Method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {Args.GetType}, Nothing).Invoke(Target, {Args})
+    End Sub
+
 End Module

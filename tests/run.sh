@@ -1,0 +1,19 @@
+#!/usr/bin/env bash
+# Builds the program and its tests, then runs every test under a virtual display.
+set -euo pipefail
+cd "$(dirname "$0")/.."
+dotnet build tests/VOEP.Tests -c Release -nologo -v q
+packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
+runner="$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+out=$(mktemp)
+status=0
+MONO_IOMAP=all xvfb-run -a mono "$runner" tests/VOEP.Tests/bin/Release/net48/VOEP.Tests.dll -parallel none -noappdomain 2>&1 | tee "$out" || status=$?
+summary=$(grep -o 'Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*' "$out" | tail -n 1)
+total=$(echo "$summary" | sed 's/Total: \([0-9]*\).*/\1/')
+errors=$(echo "$summary" | sed 's/.*Errors: \([0-9]*\).*/\1/')
+failed=$(echo "$summary" | sed 's/.*Failed: \([0-9]*\).*/\1/')
+skipped=$(echo "$summary" | sed 's/.*Skipped: \([0-9]*\).*/\1/')
+rm -f "$out"
+[ -n "$summary" ] || { echo "tests: no summary from the runner"; exit 1; }
+echo "Tests: $((total - failed - skipped)) passed, $((failed + errors)) failed, $skipped skipped"
+[ "$status" -eq 0 ] && [ "$failed" -eq 0 ] && [ "$errors" -eq 0 ]
