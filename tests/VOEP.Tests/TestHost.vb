@@ -13,7 +13,7 @@ Friend Module TestHost
     ''' </summary>
     Public ReadOnly Messages As New List(Of String)
 
-    Private ReadOnly Answers As New Queue(Of Func(Of Form, Boolean))
+    Private ReadOnly Answers As New List(Of Func(Of Form, Boolean))
     Private ReadOnly Handled As New HashSet(Of Form)
     Private ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "voep-tests-" & Guid.NewGuid.ToString("N"))
 
@@ -28,6 +28,9 @@ Friend Module TestHost
     ''' settings, with the disclaimer already agreed to.
     ''' </summary>
     Public Function Fresh() As String
+        For Each Window As Form In Application.OpenForms.Cast(Of Form).ToList
+            Window.Dispose()
+        Next
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(Root, "settings"))
         Dim Folder As String = Path.Combine(Root, Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(Folder)
@@ -61,6 +64,30 @@ Friend Module TestHost
         Return CType(MainWindow.ActiveMdiChild, Main)
     End Function
 
+    Public Function MainWindowOf(ByVal Editor As Main) As MDIParent
+        Return CType(Editor.MdiParent, MDIParent)
+    End Function
+
+    ''' <summary>
+    ''' File > Save on the editor's sheet, answering its message.
+    ''' </summary>
+    Public Sub SaveSheet(ByVal Editor As Main)
+        Editor.Activate()
+        Run(Sub() MainWindowOf(Editor).mitSave.PerformClick(), Reply(DialogResult.OK))
+        Assert.Equal({"Orders saved succesfully."}, Messages)
+    End Sub
+
+    ''' <summary>
+    ''' Leaves a text box, as focus moving on does: it is checked, and on success Validated follows.
+    ''' </summary>
+    Public Sub Leave(ByVal Box As Control, ParamArray Answers() As Func(Of Form, Boolean))
+        Run(Sub()
+                Dim Check As New ComponentModel.CancelEventArgs
+                Raise(Box, "OnValidating", Check)
+                If Not Check.Cancel Then Raise(Box, "OnValidated", EventArgs.Empty)
+            End Sub, Answers)
+    End Sub
+
     ''' <summary>
     ''' Runs the action, answering the modal windows it opens with the answers in turn. A message box
     ''' that no answer is left for gets OK; any other window, Cancel.
@@ -69,9 +96,7 @@ Friend Module TestHost
         Messages.Clear()
         Handled.Clear()
         TestHost.Answers.Clear()
-        For Each Answer In Answers
-            TestHost.Answers.Enqueue(Answer)
-        Next
+        TestHost.Answers.AddRange(Answers)
         Dim Ticker As New Timer With {.Interval = 50}
         AddHandler Ticker.Tick, AddressOf AnswerModal
         Ticker.Start()
@@ -91,11 +116,12 @@ Friend Module TestHost
         Dim Top As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not Handled.Contains(f))
         If Top Is Nothing Then Return
         If Answers.Count > 0 Then
+            Dim Answer As Func(Of Form, Boolean) = Answers(0)
+            Answers.RemoveAt(0)
             Handled.Add(Top)
-            If Answers.Peek()(Top) Then
-                Answers.Dequeue()
-            Else
+            If Not Answer(Top) Then
                 Handled.Remove(Top)
+                Answers.Insert(0, Answer)
             End If
         Else
             Handled.Add(Top)
