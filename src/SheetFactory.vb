@@ -8,14 +8,18 @@ Public Module SheetFactory
 
     Public Function CreateNewSheet() As OrderSheet
         Dim SheetInfo As New NewOrderSheetInfo
-        If New NewSheet(SheetInfo).ShowDialog() = DialogResult.OK Then Return New OrderSheet(SheetInfo)
-        Return Nothing
+        Using Dialog As New NewSheet(SheetInfo)
+            If Dialog.ShowDialog() <> DialogResult.OK Then Return Nothing
+        End Using
+        Return New OrderSheet(SheetInfo)
     End Function
 
     Public Function OpenSheet() As OrderSheet
         Dim SheetInfo As New OpenOrderSheetInfo
-        If New Manage(ManageMode.Open, SheetInfo).ShowDialog() = DialogResult.OK Then Return New OrderSheet(SheetInfo)
-        Return Nothing
+        Using Dialog As New Manage(ManageMode.Open, SheetInfo)
+            If Dialog.ShowDialog() <> DialogResult.OK Then Return Nothing
+        End Using
+        Return New OrderSheet(SheetInfo)
     End Function
 
     ''' <summary>
@@ -42,8 +46,10 @@ Public Module SheetFactory
 
     Public Function ImportSheet() As OrderSheet
         Dim SheetInfo As New ImportOrderSheetInfo
-        If New ImportSheet(SheetInfo).ShowDialog() = DialogResult.OK Then Return New OrderSheet(SheetInfo)
-        Return Nothing
+        Using Dialog As New Global.VOEP.ImportSheet(SheetInfo)
+            If Dialog.ShowDialog() <> DialogResult.OK Then Return Nothing
+        End Using
+        Return New OrderSheet(SheetInfo)
     End Function
 
 End Module

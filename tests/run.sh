@@ -6,8 +6,9 @@ dotnet build tests/VOEP.Tests -c Release -nologo -v q
 packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
 runner="$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 out=$(mktemp)
-status=0
-MONO_IOMAP=all xvfb-run -a mono "$runner" tests/VOEP.Tests/bin/Release/net48/VOEP.Tests.dll -parallel none -noappdomain 2>&1 | tee "$out" || status=$?
+# The runner's own exit code is not used: at exit Mono finalizes the test's leftover windows after
+# their display is gone, which can end the process with an error once every test has run.
+MONO_IOMAP=all xvfb-run -a mono "$runner" tests/VOEP.Tests/bin/Release/net48/VOEP.Tests.dll -parallel none -noappdomain 2>&1 | tee "$out" || true
 summary=$(grep -o 'Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*' "$out" | tail -n 1)
 total=$(echo "$summary" | sed 's/Total: \([0-9]*\).*/\1/')
 errors=$(echo "$summary" | sed 's/.*Errors: \([0-9]*\).*/\1/')
@@ -16,4 +17,4 @@ skipped=$(echo "$summary" | sed 's/.*Skipped: \([0-9]*\).*/\1/')
 rm -f "$out"
 [ -n "$summary" ] || { echo "tests: no summary from the runner"; exit 1; }
 echo "Tests: $((total - failed - skipped)) passed, $((failed + errors)) failed, $skipped skipped"
-[ "$status" -eq 0 ] && [ "$failed" -eq 0 ] && [ "$errors" -eq 0 ]
+[ "$total" -gt 0 ] && [ "$failed" -eq 0 ] && [ "$errors" -eq 0 ]

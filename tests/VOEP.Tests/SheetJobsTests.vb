@@ -1,13 +1,157 @@
+Imports System.IO
+Imports System.Linq
+
+''' <summary>
+''' The jobs of the File menu: new, open, import, save, export, manage and close.
+''' </summary>
 Public Class SheetJobsTests
 
+    ''' <summary>
+    ''' A sheet whose first order is Build Ground Unit in xNorthgate.
+    ''' </summary>
+    Private Function SheetWithAnOrder(ByVal OrderCount As Integer) As Main
+        Dim Editor As Main = NewSheetWindow(OrderCount, Account:=42)
+        TypeInto(Editor, "cboOrder", "Build Ground Unit")
+        TypeInto(Editor, "cboControl1", "xnorthgate")
+        TypeInto(Editor, "cboControl2", "eagle rifles")
+        Return Editor
+    End Function
+
+    Private Function IndexRows() As DataRow()
+        Dim Index As New SheetsDataSet.IndexTableDataTable
+        Call New SheetsDataSetTableAdapters.IndexTableTableAdapter().Fill(Index)
+        Return Index.Select()
+    End Function
+
     <Fact>
-    Public Sub NewSheetOpensAnEditorOfTheDefaultOrderCount()
-        Dim Editor As Main = NewSheetWindow(30)
+    Public Sub NewSheetRefusesABadCountryAndOpensAnEditor()
+        Fresh()
+        Settings.DefaultOrders = 60
+        Dim MainWindow As MDIParent = StartProgram()
+        Run(Sub() MainWindow.mitNew.PerformClick(),
+            OnForm(Of NewSheet)(Sub(Dialog)
+                                    Dialog.cboCountry.Text = "Atlantis"
+                                    Run(Sub() Dialog.butOK.PerformClick(), Reply(DialogResult.OK))
+                                    Dialog.cboCountry.Text = "istria minor"
+                                    Dialog.cboTech.Text = "German"
+                                    Dialog.updTurn.Value = 12
+                                    Dialog.butOK.PerformClick()
+                                End Sub))
+        Assert.Equal({"Atlantis is not a valid value for this field."}, Messages)
+        Dim Editor As Main = CType(MainWindow.ActiveMdiChild, Main)
+        Assert.Equal(60, Editor.MyOrderSheet.Orders.Count)
+        Assert.Equal("ISTRI001TP012", Editor.MyOrderSheet.TableName)
+        Assert.Equal({"Country: Istria Minor", "Game: 1", "Turn: 12", "Tech: German"},
+                     {MainWindow.sblCountry.Text, MainWindow.sblGame.Text, MainWindow.sblTurn.Text, MainWindow.sblTech.Text})
+        Assert.Equal(Editor.MyOrderSheet.TableName, Settings.LastSheet)
+    End Sub
+
+    <Fact>
+    Public Sub OpenShowsTheSheetTreeAndOpensTheSheetClickedTwice()
+        Dim Editor As Main = SheetWithAnOrder(30)
+        SaveSheet(Editor)
+        Dim Tree As String = ""
+        Run(Sub() MainWindowOf(Editor).mitOpen.PerformClick(),
+            OnForm(Of Manage)(Sub(Dialog)
+                                  Dim Turn As TreeNode = Dialog.tvwList.Nodes(0).Nodes(0)
+                                  Tree = Dialog.tvwList.Nodes(0).Text & "/" & Turn.Text
+                                  Raise(Dialog.tvwList, "OnNodeMouseDoubleClick", New TreeNodeMouseClickEventArgs(Turn, MouseButtons.Left, 2, 0, 0))
+                              End Sub))
+        Assert.Equal("Aldoria 1/Turn 01", Tree)
+        Dim Opened As Main = CType(MainWindowOf(Editor).ActiveMdiChild, Main)
+        Assert.NotSame(Editor, Opened)
+        Assert.Equal(30, Opened.MyOrderSheet.Orders.Count)
+        Assert.Equal({"BGU", "xNorthgate", "Eagle Rifles"},
+                     {Opened.MyOrderSheet.Orders(0).OrderCode, Opened.MyOrderSheet.Orders(0).Arguments(1), Opened.MyOrderSheet.Orders(0).Arguments(2)})
+    End Sub
+
+    <Fact>
+    Public Sub ExportWritesTheTurnFileAndImportReadsItBack()
+        Dim Editor As Main = SheetWithAnOrder(31)
+        Dim TurnFile As String = Path.Combine(DataFolder(), "ALDOR1.TRN")
+        Run(Sub() MainWindowOf(Editor).mitExport.PerformClick(), Reply(DialogResult.Yes), Reply(DialogResult.OK), ChooseFile(TurnFile))
+        Assert.Equal({"You have entered 31 orders. This is not a multiple of 30. Are you sure you want to export?", "Orders saved succesfully."}, Messages)
+        Dim Records As String = File.ReadAllText(TurnFile)
+        Assert.Equal(31 * 576, Records.Length)
+        Assert.StartsWith("00042   00001   " & New String(ChrW(0), 4) & "aldor bgu   xnorthgate      Eagle Rifles    ", Records)
+
+        Settings.SaveImportedSheet = True
+        Run(Sub() MainWindowOf(Editor).mitImport.PerformClick(), ChooseFile(TurnFile),
+            OnForm(Of ImportSheet)(Sub(Dialog)
+                                       Dialog.updTurn.Value = 2
+                                       Dialog.cboTech.SelectedItem = "American"
+                                       Dialog.butOK.PerformClick()
+                                   End Sub), Reply(DialogResult.OK))
+        Assert.Equal({"Orders saved succesfully."}, Messages)
+        Dim Imported As OrderSheet = CType(MainWindowOf(Editor).ActiveMdiChild, Main).MyOrderSheet
+        Assert.Equal({"Aldoria", "ALDOR001TP002", "31"}, {Imported.Country, Imported.TableName, CStr(Imported.Orders.Count)})
+        Assert.Equal({"BGU", "xNorthgate", "Eagle Rifles"},
+                     {Imported.Orders(0).OrderCode, Imported.Orders(0).Arguments(1), Imported.Orders(0).Arguments(2)})
+        Assert.True(CheckIfTableExist("ALDOR001TP002"))
+    End Sub
+
+    Private Function DataFolder() As String
+        Return CStr(AppDomain.CurrentDomain.GetData("DataDirectory"))
+    End Function
+
+    <Fact>
+    Public Sub SaveWritesTheSheetAndRewritesItTheSecondTime()
+        Dim Editor As Main = SheetWithAnOrder(30)
+        SaveSheet(Editor)
+        TypeInto(Editor, "cboControl1", "xhighcliff")
+        SaveSheet(Editor)
+        Assert.False(Editor.MyOrderSheet.HasChanges)
+        Dim Rows() As DataRow = IndexRows()
+        Assert.Equal({"ALDOR001TP001", "1", "Aldoria", "American", "1", "42", "30"}, Rows.Single.ItemArray.Select(Function(v) CStr(v)))
+        Dim Saved As OrderSheet = SheetFactory.OpenSheet("ALDOR001TP001")
+        Assert.Equal(30, Saved.Orders.Count)
+        Assert.Equal("xHighcliff", Saved.Orders(0).Arguments(1))
+    End Sub
+
+    <Fact>
+    Public Sub ManageChangesTurnCountryAndGameAndDeletes()
+        Dim Editor As Main = SheetWithAnOrder(30)
+        SaveSheet(Editor)
+        Dim Names As New List(Of String)
+        Dim Pick = Sub(Dialog As Manage)
+                       Dialog.tvwList.SelectedNode = Dialog.tvwList.Nodes(0).Nodes(0)
+                   End Sub
+        Dim Note = Sub(Dialog As Manage)
+                       Names.Add(If(Dialog.tvwList.Nodes.Count = 0, "", Dialog.tvwList.Nodes(0).Text & "/" & Dialog.tvwList.Nodes(0).Nodes(0).Name))
+                   End Sub
+        Run(Sub() MainWindowOf(Editor).mitManage.PerformClick(),
+            OnForm(Of Manage)(Sub(Dialog)
+                                  Pick(Dialog)
+                                  Run(Sub() Dialog.mitChangeTurn.PerformClick(), EnterText("5"))
+                                  Note(Dialog)
+                                  Pick(Dialog)
+                                  Run(Sub() Dialog.mitChangeCountry.PerformClick(),
+                                      OnForm(Of ChangeCountry)(Sub(Choice)
+                                                                   Choice.cboCountry.Text = "Brevania"
+                                                                   Choice.ValidateChildren()
+                                                                   Choice.butOK.PerformClick()
+                                                               End Sub))
+                                  Note(Dialog)
+                                  Pick(Dialog)
+                                  Run(Sub() Dialog.mitChangeGame.PerformClick(), EnterText("12"))
+                                  Note(Dialog)
+                                  Pick(Dialog)
+                                  Dialog.mitDelete.PerformClick()
+                                  Note(Dialog)
+                                  Dialog.Close()
+                              End Sub))
         Assert.Empty(Messages)
-        Assert.Equal(30, Editor.MyOrderSheet.Orders.Count)
-        Assert.Equal("ALDOR001TP001", Editor.MyOrderSheet.TableName)
-        Dim MainWindow As MDIParent = CType(Editor.MdiParent, MDIParent)
-        Assert.Equal("Tech: American", MainWindow.sblTech.Text)
+        Assert.Equal({"Aldoria 1/ALDOR001TP005", "Brevania 1/BREVA001TP005", "Brevania 12/BREVA012TP005", ""}, Names)
+        Assert.Empty(IndexRows())
+    End Sub
+
+    <Fact>
+    Public Sub ClosingAChangedSheetAsksToSaveIt()
+        Dim Editor As Main = SheetWithAnOrder(30)
+        Run(Sub() MainWindowOf(Editor).mitClose.PerformClick(), Reply(DialogResult.Yes), Reply(DialogResult.OK))
+        Assert.Equal({"Do you wish to save Aldoria 1 Turn 1?", "Orders saved succesfully."}, Messages)
+        Assert.Equal("ALDOR001TP001", IndexRows().Single()("TableName"))
+        Assert.True(Editor.IsDisposed)
     End Sub
 
 End Class

@@ -15,6 +15,7 @@ Friend Module TestHost
 
     Private ReadOnly Answers As New List(Of Func(Of Form, Boolean))
     Private ReadOnly Handled As New HashSet(Of Form)
+    Private Depth As Integer
     Private ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "voep-tests-" & Guid.NewGuid.ToString("N"))
 
     Public ReadOnly Property Settings() As Global.VOEP.My.MySettings
@@ -55,9 +56,10 @@ Friend Module TestHost
     ''' <summary>
     ''' Fresh data, the main window started, and a new sheet of the given order count in its editor.
     ''' </summary>
-    Public Function NewSheetWindow(ByVal OrderCount As Integer, Optional ByVal Turn As Integer = 1) As Main
+    Public Function NewSheetWindow(ByVal OrderCount As Integer, Optional ByVal Turn As Integer = 1, Optional ByVal Account As Integer = 0) As Main
         Fresh()
         Settings.DefaultOrders = OrderCount
+        Settings.Account = Account
         Settings.LatestTurn = Turn - 1
         Dim MainWindow As MDIParent = StartProgram()
         Run(Sub() MainWindow.mitNew.PerformClick(), OnForm(Of NewSheet)(Sub(Dialog) Dialog.butOK.PerformClick()))
@@ -93,13 +95,20 @@ Friend Module TestHost
     ''' that no answer is left for gets OK; any other window, Cancel.
     ''' </summary>
     Public Sub Run(ByVal Action As Action, ParamArray Answers() As Func(Of Form, Boolean))
-        Messages.Clear()
-        Handled.Clear()
+        ' A timer does not tick while its own answer runs, so an answer that opens a window of its
+        ' own runs that step through Run again, with a timer and answers of its own.
+        Dim Outer As List(Of Func(Of Form, Boolean)) = TestHost.Answers.ToList
+        If Outer.Count = 0 AndAlso Depth = 0 Then
+            Messages.Clear()
+            Handled.Clear()
+        End If
         TestHost.Answers.Clear()
         TestHost.Answers.AddRange(Answers)
+        Depth += 1
         Dim Ticker As New Timer With {.Interval = 50}
         AddHandler Ticker.Tick, AddressOf AnswerModal
         Ticker.Start()
+        Dim Unused As Integer
         Try
             Action()
             For i As Integer = 1 To 5
@@ -108,8 +117,12 @@ Friend Module TestHost
         Finally
             Ticker.Stop()
             Ticker.Dispose()
+            Depth -= 1
+            Unused = TestHost.Answers.Count
+            TestHost.Answers.Clear()
+            TestHost.Answers.AddRange(Outer)
         End Try
-        Assert.True(TestHost.Answers.Count = 0, TestHost.Answers.Count & " answer(s) not used; messages: " & String.Join(" | ", Messages))
+        Assert.True(Unused = 0, Unused & " answer(s) not used; messages: " & String.Join(" | ", Messages))
     End Sub
 
     Private Sub AnswerModal(ByVal sender As Object, ByVal e As EventArgs)
