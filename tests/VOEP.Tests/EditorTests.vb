@@ -1,5 +1,14 @@
 Imports System.Linq
+
+''' <summary>
+''' The jobs of the editor window: entering orders, double orders, moving, inserting and removing,
+''' repeating and the order list.
+''' </summary>
 Public Class EditorTests
+
+    Private Function OrderList(ByVal Editor As Main) As OrderList
+        Return Editor.Controls.OfType(Of OrderList).Single
+    End Function
 
     <Fact>
     Public Sub EnteringAnOrderShowsItsFieldsAndChecksThem()
@@ -18,6 +27,103 @@ Public Class EditorTests
         TypeInto(Editor, "cboControl2", "xRedford", Reply(DialogResult.OK))
         Assert.Equal({"xRedford is not a valid value for this field."}, Messages)
         Assert.Equal("xNorthgate", Editor.MyCurrentOrder.MyListBlockSingle.lblArgument1.Text)
+
+        Run(Sub() Editor.bniMoveNextItem.PerformClick())
+        Assert.Equal(Color.Orange, CType(Editor.MyOrderSheet.Orders(0), Order).MyListBlockSingle.lblNumber.BackColor)
+    End Sub
+
+    <Fact>
+    Public Sub DoubleAndSingleSwitchTheBlockAndTheNumbering()
+        Dim Editor As Main = NewSheetWindow(30)
+        Run(Sub() CType(Block(Editor), EditBlockSingle).butDouble.PerformClick())
+        Assert.IsType(Of EditBlockDouble)(Block(Editor))
+        Assert.Single(Block(Editor).Controls.Find("cboControl34", True))
+        Assert.Contains(CType(Editor.MyOrderSheet.Orders(0), Order).MyListBlockDouble, OrderList(Editor).pnlOrderList.Controls.OfType(Of ListBlockDouble))
+        Assert.Equal(3, Editor.MyOrderSheet.Orders(1).OrderNumber)
+
+        Run(Sub() CType(Block(Editor), EditBlockDouble).butSingle.PerformClick())
+        Assert.IsType(Of EditBlockSingle)(Block(Editor))
+        Assert.Equal(2, Editor.MyOrderSheet.Orders(1).OrderNumber)
+    End Sub
+
+    <Fact>
+    Public Sub NavigationWrapsGoesToANumberAndAltEnterAddsPastTheLast()
+        Dim Editor As Main = NewSheetWindow(30)
+        Run(Sub() Editor.bniMovePreviousItem.PerformClick())
+        Assert.Equal(30, Editor.MyCurrentOrder.OrderNumber)
+        Run(Sub() Editor.bniMoveNextItem.PerformClick())
+        Assert.Equal(1, Editor.MyCurrentOrder.OrderNumber)
+
+        Editor.bniPosition.Text = "5"
+        Leave(Editor.bniPosition.TextBox)
+        Assert.Equal(5, Editor.MyCurrentOrder.OrderNumber)
+        Assert.Equal("5", Editor.bniPosition.Text)
+        Editor.bniPosition.Text = "32"
+        Leave(Editor.bniPosition.TextBox, Reply(DialogResult.OK))
+        Assert.Equal({"32 is not a valid order number."}, Messages)
+
+        Run(Sub() Editor.bniMoveLastItem.PerformClick())
+        Run(Sub() Raise(Editor, "OnKeyUp", New KeyEventArgs(Keys.Enter Or Keys.Alt)))
+        Assert.Equal(31, Editor.MyOrderSheet.Orders.Count)
+        Assert.Equal(31, Editor.MyCurrentOrder.OrderNumber)
+    End Sub
+
+    <Fact>
+    Public Sub InsertAndRemoveWorkAtTheCurrentOrder()
+        Dim Editor As Main = NewSheetWindow(30)
+        TypeInto(Editor, "cboOrder", "Rail Move")
+        Run(Sub() Editor.butInsert.PerformClick())
+        Assert.Equal(31, Editor.MyOrderSheet.Orders.Count)
+        Assert.Equal({"", "RAI"}, {Editor.MyOrderSheet.Orders(0).OrderCode, Editor.MyOrderSheet.Orders(1).OrderCode})
+        Assert.Equal(2, Editor.MyOrderSheet.Orders(1).OrderNumber)
+
+        Run(Sub() Editor.butRemove.PerformClick())
+        Assert.Equal(30, Editor.MyOrderSheet.Orders.Count)
+        Assert.Equal("RAI", Editor.MyCurrentOrder.OrderCode)
+        Assert.Equal(1, Editor.MyCurrentOrder.OrderNumber)
+    End Sub
+
+    <Fact>
+    Public Sub RepeatCopiesThePreviousOrder()
+        Dim Editor As Main = NewSheetWindow(30)
+        TypeInto(Editor, "cboOrder", "Build Ground Unit")
+        TypeInto(Editor, "cboControl1", "xnorthgate")
+        Run(Sub() Editor.bniMoveNextItem.PerformClick())
+        ' Mono checks a removed control that held the focus, so the block that Alt+R replaces
+        ' must not hold it: here the position box does.
+        Editor.bniPosition.Focus()
+        Run(Sub() Raise(Editor, "OnKeyUp", New KeyEventArgs(Keys.R Or Keys.Alt)))
+        Assert.Equal({"BGU", "xNorthgate"}, {Editor.MyCurrentOrder.OrderCode, Editor.MyCurrentOrder.Arguments(1)})
+    End Sub
+
+    <Fact>
+    Public Sub OrderListSelectsCopiesInsertsRemovesAndMoves()
+        Dim Editor As Main = NewSheetWindow(30)
+        TypeInto(Editor, "cboOrder", "Rail Move")
+        Dim Orders As ArrayList = Editor.MyOrderSheet.Orders
+        Dim First As Order = CType(Orders(0), Order)
+        Dim Row = Function(i As Integer) CType(Orders(i), Order).MyListBlockSingle
+
+        Raise(Row(0).lblArgument1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Assert.Equal({First}, Helper.SelectedOrders.Cast(Of Order))
+        Run(Sub() Row(0).mitCopy.PerformClick())
+        Raise(Row(2).cmsOrderList, "OnOpening", New ComponentModel.CancelEventArgs)
+        Assert.True(Row(2).mitInsertCopied.Enabled)
+        Run(Sub() Row(2).mitInsertCopied.PerformClick())
+        Assert.Equal({"RAI", "", "RAI", ""}, Orders.Cast(Of Order).Take(4).Select(Function(o) o.OrderCode))
+
+        Run(Sub() Row(0).mitInsertNew.PerformClick())
+        Assert.Equal(32, Orders.Count)
+        Run(Sub() Row(0).mitRemove.PerformClick())
+        Assert.Same(First, Orders(0))
+
+        Helper.Dragging = True
+        Run(Sub() Raise(Row(5).lblNumber, "OnDragDrop", New DragEventArgs(New DataObject(First), 0, 0, 0, DragDropEffects.Move, DragDropEffects.Move)))
+        Assert.Same(First, Orders(5))
+        Assert.Equal(6, First.OrderNumber)
+
+        Run(Sub() Raise(Row(7).lblArgument2, "OnDoubleClick", EventArgs.Empty))
+        Assert.Equal(7, Editor.MyOrderSheet.Index)
     End Sub
 
 End Class

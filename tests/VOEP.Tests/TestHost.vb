@@ -39,6 +39,7 @@ Friend Module TestHost
         Settings.Reset()
         Settings.DisclaimerAgreed = True
         Helper.SelectedOrders.Clear()
+        Helper.ValidationError = False
         Helper.Clipboard.Clear()
         Helper.IndexTable.Clear()
         Return Folder
