@@ -88,10 +88,9 @@ Public Class EditorTests
         Dim Editor As Main = NewSheetWindow(30)
         TypeInto(Editor, "cboOrder", "Build Ground Unit")
         TypeInto(Editor, "cboControl1", "xnorthgate")
-        Run(Sub() Editor.bniMoveNextItem.PerformClick())
-        ' Mono checks a removed control that held the focus, so the block that Alt+R replaces
-        ' must not hold it: here the position box does.
-        Editor.bniPosition.Focus()
+        ' The second order is reached from the list, which leaves the focus outside the order
+        ' block that Alt+R replaces: Mono checks a removed control that held the focus.
+        Run(Sub() Raise(CType(Editor.MyOrderSheet.Orders(1), Order).MyListBlockSingle.lblArgument1, "OnDoubleClick", EventArgs.Empty))
         Run(Sub() Raise(Editor, "OnKeyUp", New KeyEventArgs(Keys.R Or Keys.Alt)))
         Assert.Equal({"BGU", "xNorthgate"}, {Editor.MyCurrentOrder.OrderCode, Editor.MyCurrentOrder.Arguments(1)})
     End Sub
