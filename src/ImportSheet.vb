@@ -16,9 +16,10 @@ Public Class ImportSheet
         If dlgReturn = Windows.Forms.DialogResult.OK Then
             Me.SheetInfo.ImportString = System.IO.File.ReadAllText(dlgFileImport.FileName)
             Dim Result(34) As String
-            ' Mid is 1-based: characters 1-8 hold the account, so "00001234" becomes "1234".
-            SheetInfo.Account = Mid(SheetInfo.ImportString, 1, 8).TrimStart("0").Trim(" ")
-            SheetInfo.Game = Mid(SheetInfo.ImportString, 9, 8).TrimStart("0").Trim(" ")
+            ' Mid is 1-based: characters 1-8 hold the account, so "00001234" becomes 1234, and
+            ' "00000" 0.
+            SheetInfo.Account = Val(Mid(SheetInfo.ImportString, 1, 8))
+            SheetInfo.Game = Val(Mid(SheetInfo.ImportString, 9, 8))
             ' Each sheet is 576 characters, so a 1152-character file gives 2.
             SheetInfo.Length = SheetInfo.ImportString.Length / 576
             ' Apostrophes are doubled so a nation code containing one cannot break the

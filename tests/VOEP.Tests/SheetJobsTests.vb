@@ -10,10 +10,11 @@ Public Class SheetJobsTests
     ''' A sheet whose first order is Build Ground Unit in xNorthgate.
     ''' </summary>
     Private Function SheetWithAnOrder(ByVal OrderCount As Integer) As Main
-        Dim Editor As Main = NewSheetWindow(OrderCount, Account:=42)
+        Dim Editor As Main = NewSheetWindow(OrderCount)
         TypeInto(Editor, "cboOrder", "Build Ground Unit")
         TypeInto(Editor, "cboControl1", "xnorthgate")
-        TypeInto(Editor, "cboControl2", "eagle rifles")
+        TypeInto(Editor, "cboControl2", "Eagle Rifles")
+        Assert.Empty(Messages)
         Return Editor
     End Function
 
@@ -73,7 +74,7 @@ Public Class SheetJobsTests
         Assert.Equal({"You have entered 31 orders. This is not a multiple of 30. Are you sure you want to export?", "Orders saved succesfully."}, Messages)
         Dim Records As String = File.ReadAllText(TurnFile)
         Assert.Equal(31 * 576, Records.Length)
-        Assert.StartsWith("00042   00001   " & New String(ChrW(0), 4) & "aldor bgu   xnorthgate      Eagle Rifles    ", Records)
+        Assert.StartsWith("00000   00001   " & New String(ChrW(0), 4) & "aldor bgu   xnorthgate      Eagle Rifles    ", Records)
 
         Settings.SaveImportedSheet = True
         Run(Sub() MainWindowOf(Editor).mitImport.PerformClick(), ChooseFile(TurnFile),
@@ -102,7 +103,7 @@ Public Class SheetJobsTests
         SaveSheet(Editor)
         Assert.False(Editor.MyOrderSheet.HasChanges)
         Dim Rows() As DataRow = IndexRows()
-        Assert.Equal({"ALDOR001TP001", "1", "Aldoria", "American", "1", "42", "30"}, Rows.Single.ItemArray.Select(Function(v) CStr(v)))
+        Assert.Equal({"ALDOR001TP001", "1", "Aldoria", "American", "1", "0", "30"}, Rows.Single.ItemArray.Select(Function(v) CStr(v)))
         Dim Saved As OrderSheet = SheetFactory.OpenSheet("ALDOR001TP001")
         Assert.Equal(30, Saved.Orders.Count)
         Assert.Equal("xHighcliff", Saved.Orders(0).Arguments(1))

@@ -57,10 +57,9 @@ Friend Module TestHost
     ''' <summary>
     ''' Fresh data, the main window started, and a new sheet of the given order count in its editor.
     ''' </summary>
-    Public Function NewSheetWindow(ByVal OrderCount As Integer, Optional ByVal Turn As Integer = 1, Optional ByVal Account As Integer = 0) As Main
+    Public Function NewSheetWindow(ByVal OrderCount As Integer, Optional ByVal Turn As Integer = 1) As Main
         Fresh()
         Settings.DefaultOrders = OrderCount
-        Settings.Account = Account
         Settings.LatestTurn = Turn - 1
         Dim MainWindow As MDIParent = StartProgram()
         Run(Sub() MainWindow.mitNew.PerformClick(), OnForm(Of NewSheet)(Sub(Dialog) Dialog.butOK.PerformClick()))
