@@ -6,7 +6,6 @@ Partial Public Class VOEPDataSet
     Inherits DataSet
 
     Public Sub New()
-
         Tables.Add(New BordersDataTable)
         Tables.Add(New ControlOptionsDataTable)
         Tables.Add(New CountriesDataTable)
