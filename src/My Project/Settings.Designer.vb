@@ -24,7 +24,7 @@ Namespace My
 
         ''' <summary>
         ''' Mono writes a setting that was never read as an empty value, which it can't read back, so each
-        ''' value is read before a save.
+        ''' value is read, and set again, before a save.
         ''' </summary>
         Private Sub MySettings_SettingsSaving(ByVal sender As Object, ByVal e As Global.System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
             For Each SettingProperty As Global.System.Configuration.SettingsProperty In Me.Properties
