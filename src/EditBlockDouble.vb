@@ -38,7 +38,9 @@ Public Class EditBlockDouble
     Private Sub cboOrder_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cboOrder.Validating
         ' An empty order name is accepted; any other text must match an entry in the list exactly.
         If Not sender.Text = "" And Not OrderAutoCompleteList.Contains(sender.Text) Then
-            MessageBox.Show(sender.Text & " is not a valid value for this field.", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            ' Under Mono it is checked again when the window is activated (see cboControl_Validating).
+            If Not ValidationError Then MessageBox.Show(sender.Text & " is not a valid value for this field.", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            ValidationError = True
             e.Cancel = True
             sender.Select(0, sender.Text.Length)
         End If
@@ -47,7 +49,7 @@ Public Class EditBlockDouble
     Private Sub cboOrder_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboOrder.Validated
         ' Read TabOut before the order name is updated and focus moves, since both can raise
         ' further focus events.
-        Dim TabNext As Boolean = TabOut
+        Dim TabNext As Boolean = TabOut And TabPressed
 
         ' The sheet is only marked as changed when the name really differs. A cancelled Validating
         ' never reaches this handler.
@@ -58,7 +60,8 @@ Public Class EditBlockDouble
         End If
 
         ' After the order name, focus goes to the first argument field.
-        If TabNext Then cboControl1.Focus()
+        ' Under Mono the focus is moved once the move under way is done (see cboControl_Validated).
+        If TabNext Then BeginInvoke(New MethodInvoker(Sub() cboControl1.Focus()))
         TabOut = True
     End Sub
 
@@ -91,9 +94,11 @@ Public Class EditBlockDouble
         ' An empty field is still passed to IsArgValid. Whether it is accepted depends on that
         ' check.
         If Not ParentOrder.IsArgValid(sender.Tag, sender.Text, ParentOrder.Formats(sender.Tag), True) Then
-            ' ValidationError is only ever set here, never cleared.
+            ' Under Mono the focused field is checked again each time the window is activated, so
+            ' also when the message closes: until a key is released (Main_KeyUp clears the flag) it
+            ' is refused without another message.
+            If Not ValidationError Then MessageBox.Show(sender.Text & " is not a valid value for this field.", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
             ValidationError = True
-            MessageBox.Show(sender.Text & " is not a valid value for this field.", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
             e.Cancel = True
             sender.Select(0, sender.Text.Length)
         End If
@@ -119,7 +124,7 @@ Public Class EditBlockDouble
                                                                                                           cboControl33.Validated, cboControl34.Validated
 
         ' Read TabOut before anything below can change it through focus events.
-        Dim TabNext As Boolean = TabOut
+        Dim TabNext As Boolean = TabOut And TabPressed
 
         ' Casing is corrected before the comparison. Only a change that is still there after
         ' correction marks the sheet, and the stored argument always holds the corrected text.
@@ -136,7 +141,10 @@ Public Class EditBlockDouble
             ParentOrder.UpdateBlocks(sender.Tag)
         End If
 
-        If TabNext Then
+        ' Under Mono, Validated runs before the focus has moved, and that move then undoes a Select
+        ' made here, or a Select here checks this field again from inside its own check. So the
+        ' focus is moved once the move under way is done.
+        If TabNext Then BeginInvoke(New MethodInvoker(Sub()
             ' With Shift held, focus steps back to the previous control in tab order.
             If ShiftPressed Then
                 GetNextControl(sender, False).Select()
@@ -149,7 +157,7 @@ Public Class EditBlockDouble
                     cboOrder.Select()
                 End If
             End If
-        End If
+        End Sub))
         ' Reset so the next keyboard move starts from the default.
         TabOut = True
 

@@ -22,19 +22,22 @@ Public Class EditBlockSingle
     Private Sub cboOrder_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cboOrder.Validating
         ' An empty order is accepted. Any other text must be in the autocomplete list.
         If sender.Text <> "" And Not Helper.OrderAutoCompleteList.Contains(sender.Text) Then
-            MessageBox.Show(sender.Text & " is not a valid value for this field.", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            ' Under Mono it is checked again when the window is activated (see cboControl_Validating).
+            If Not Helper.ValidationError Then MessageBox.Show(sender.Text & " is not a valid value for this field.", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Helper.ValidationError = True
             e.Cancel = True
             sender.Select(0, sender.Text.Length)
         End If
     End Sub
     Private Sub cboOrder_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboOrder.Validated
-        Dim GoForward As Boolean = TabOut
+        Dim GoForward As Boolean = TabOut And Helper.TabPressed
         If ParentOrder.OrderName <> sender.Text Then
             ParentOrder.ParentSheet.HasChanges = True
             ParentOrder.OrderName = sender.Text
             ParentOrder.UpdateBlocks(0)
         End If
-        If GoForward Then cboControl1.Focus()
+        ' Under Mono the focus is moved once the move under way is done (see cboControl_Validated).
+        If GoForward Then BeginInvoke(New MethodInvoker(Sub() cboControl1.Focus()))
         TabOut = True
     End Sub
     Private Sub cboControl_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cboControl17.Validating, cboControl16.Validating, cboControl15.Validating, cboControl14.Validating, cboControl13.Validating, cboControl12.Validating, cboControl11.Validating, cboControl10.Validating, cboControl9.Validating, cboControl8.Validating, cboControl7.Validating, cboControl6.Validating, cboControl5.Validating, cboControl4.Validating, cboControl3.Validating, cboControl2.Validating, cboControl1.Validating
@@ -46,14 +49,17 @@ Public Class EditBlockSingle
         End If
         ' Tag holds the field number 1 to 17 as text. It indexes both Arguments and Formats.
         If Not ParentOrder.IsArgValid(sender.Tag, sender.Text, ParentOrder.Formats(sender.Tag), True) Then
+            ' Under Mono the focused field is checked again each time the window is activated, so
+            ' also when the message closes: until a key is released (Main_KeyUp clears the flag) it
+            ' is refused without another message.
+            If Not Helper.ValidationError Then MessageBox.Show(sender.Text & " is not a valid value for this field.", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Helper.ValidationError = True
-            MessageBox.Show(sender.Text & " is not a valid value for this field.", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
             e.Cancel = True
             sender.Select(0, sender.Text.Length)
         End If
     End Sub
     Private Sub cboControl_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboControl17.Validated, cboControl16.Validated, cboControl15.Validated, cboControl14.Validated, cboControl13.Validated, cboControl12.Validated, cboControl11.Validated, cboControl10.Validated, cboControl9.Validated, cboControl8.Validated, cboControl7.Validated, cboControl6.Validated, cboControl5.Validated, cboControl4.Validated, cboControl3.Validated, cboControl2.Validated, cboControl1.Validated
-        Dim GoForward As Boolean = TabOut
+        Dim GoForward As Boolean = TabOut And Helper.TabPressed
         ' Casing is applied before the comparison, so the stored argument and the change check
         ' both use the cased text.
         sender.Text = Helper.CheckCasing(sender.Text)
@@ -66,7 +72,10 @@ Public Class EditBlockSingle
             ParentOrder.UpdateBlocks(sender.Tag)
         End If
         'Make the effing thing tab
-        If GoForward Then
+        ' Under Mono, Validated runs before the focus has moved, and that move then undoes a Select
+        ' made here, or a Select here checks this field again from inside its own check. So the
+        ' focus is moved once the move under way is done.
+        If GoForward Then BeginInvoke(New MethodInvoker(Sub()
             ' Shift+Tab always steps back. Tab moves to the next field only if it is visible, and
             ' otherwise wraps to the order box.
             If Helper.ShiftPressed Then
@@ -78,7 +87,7 @@ Public Class EditBlockSingle
                     cboOrder.Select()
                 End If
             End If
-        End If
+        End Sub))
         TabOut = True
     End Sub
     ''' <summary>

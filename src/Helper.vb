@@ -14,6 +14,9 @@ Module Helper
     Public Dragging As Boolean
 
     Public ShiftPressed As Boolean
+    ' True while a Tab (or an Enter turned into one) is handled: only then does a field's Validated
+    ' handler move the focus on.
+    Public TabPressed As Boolean
 
     Public DefaultOutputDir As String
 
@@ -277,6 +280,15 @@ Module Helper
             Return True
         Else : Return False
         End If
+    End Function
+
+    ''' <summary>
+    ''' The number that a number box shows, within its Minimum and Maximum. Under Mono, once the box
+    ''' has written the text it already showed, the next one-character edit is not taken as the
+    ''' user's, and Value keeps the old number.
+    ''' </summary>
+    Public Function ShownNumber(ByVal Box As NumericUpDown) As Decimal
+        Return Math.Min(Box.Maximum, Math.Max(Box.Minimum, CDec(Val(Box.Text))))
     End Function
 
 End Module

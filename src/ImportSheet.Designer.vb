@@ -99,7 +99,8 @@ Partial Class ImportSheet
         '
         'dlgFileImport
         '
-        Me.dlgFileImport.Filter = "Order Files (.trn)|*.trn|All Files (*.*)|*.*"
+        ' Mono matches the pattern case-sensitively, and Export writes .TRN, so both cases are listed.
+        Me.dlgFileImport.Filter = "Order Files (.trn)|*.trn;*.TRN|All Files (*.*)|*.*"
         '
         'VOEPDataSet
         '

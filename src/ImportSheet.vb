@@ -36,7 +36,7 @@ Public Class ImportSheet
     End Sub
     Private Sub butOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butOK.Click
         ' updTurn is limited to 1-73, so Int16 always fits.
-        SheetInfo.Turn = Convert.ToInt16(updTurn.Value)
+        SheetInfo.Turn = Convert.ToInt16(ShownNumber(updTurn))
         ' SelectedItem is Nothing if no tech was chosen.
         SheetInfo.Tech = cboTech.SelectedItem
     End Sub

@@ -69,8 +69,9 @@ Public Class ListBlockSingle
     ''' dragging does not change the selection.
     ''' </summary>
     Private Sub ListBlock_DragStart(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblNumber.MouseDown
-        sender.DoDragDrop(Me.ParentOrder, DragDropEffects.Move)
+        ' DoDragDrop returns only when the drag has ended, so the flag is set before it starts.
         Helper.Dragging = True
+        sender.DoDragDrop(Me.ParentOrder, DragDropEffects.Move)
     End Sub
 
     Private Sub ListBlock_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MyBase.DragEnter, tblListBlockSingle.DragEnter, lblNumber.DragEnter, lblOrderCode.DragEnter, lblArgument1.DragEnter, lblArgument2.DragEnter, lblArgument3.DragEnter, lblArgument4.DragEnter, lblArgument5.DragEnter, lblArgument6.DragEnter, lblArgument7.DragEnter, lblArgument8.DragEnter, lblArgument9.DragEnter, lblArgument10.DragEnter, lblArgument11.DragEnter, lblArgument12.DragEnter, lblArgument13.DragEnter, lblArgument14.DragEnter, lblArgument15.DragEnter, lblArgument16.DragEnter, lblArgument17.DragEnter

@@ -170,6 +170,21 @@ Public Class MDIParent
 
     End Sub
 
+    ''' <summary>
+    ''' The close box ends as File > Exit does: the editors are closed first. Under Mono, closing the
+    ''' main window asks each editor (which disposes a changed sheet) and then still checks the
+    ''' editors' fields against that sheet, before it asks again.
+    ''' </summary>
+    Protected Overrides Sub WndProc(ByRef m As Message)
+        Const WM_CLOSE As Integer = &H10
+        If m.Msg = WM_CLOSE Then
+            For Each FrmMdiChirld As Form In Me.MdiChildren
+                FrmMdiChirld.Close()
+            Next
+        End If
+        MyBase.WndProc(m)
+    End Sub
+
     Private Sub mitExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mitExit.Click
         For Each FrmMdiChirld As Form In Me.MdiChildren
             FrmMdiChirld.Close()
@@ -203,10 +218,10 @@ Public Class MDIParent
     Private Sub mitRepeat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mitRepeat.Click
         Dim activeChild As Main _
             = CType(Me.ActiveMdiChild, Main)
-        ' The key is sent only while a sheet form is active, so it reaches that form's focused
-        ' control.
+        ' Alt+R is handed only to a sheet form that is active. Under Mono, SendKeys drops the keys
+        ' when no window is active, so the form's key handler is called directly.
         If Not activeChild Is Nothing Then
-            SendKeys.Send("%r")
+            activeChild.Main_KeyUp(activeChild, New KeyEventArgs(Keys.Alt Or Keys.R))
         End If
     End Sub
 

@@ -104,7 +104,7 @@ Public Class Main
 
     End Sub
 
-    Private Sub Main_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
+    Friend Sub Main_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
 
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
         ' Name:        Main_KeyUp
@@ -132,26 +132,32 @@ Public Class Main
 
             If e.KeyCode = Keys.Enter Then
                 If e.Alt = True Then
-                    If ebEditBlock.Validate Then
+                    If ebEditBlock.ValidateChildren Then
                         ' Index is zero-based while order numbers start at 1, so on the last order
                         ' a new one is appended before stepping. For example, with 5 orders at
                         ' Index 4, order 6 is added, and MoveNext then always has a target.
                         If MyOrderSheet.Index = MyOrderSheet.Orders.Count - 1 Then MyOrderSheet.Orders.Add(New Order(MyOrderSheet, MyOrderSheet.Orders.Count + 1))
                         MyOrderSheet.MoveNext()
                         ' After moving, focus returns to the order combobox of the newly built
-                        ' edit block.
-                        ebEditBlock.Controls.Find("cboOrder", True)(0).Select()
+                        ' edit block. Under Mono, Select gives the new block no focus; Focus does.
+                        ebEditBlock.Controls.Find("cboOrder", True)(0).Focus()
                     End If
                     e.Handled = True
                 Else
                     ' A plain Enter is turned into a Tab so that focus moves to the next field.
-                    SendKeys.Send("{TAB}")
+                    ' Under Mono, SendKeys does not reach the focused field, so the Tab is handed
+                    ' on here.
+                    MarkTab()
+                    ProcessDialogKey(Keys.Tab)
                     e.Handled = True
                 End If
             End If
 
             ' If the alt+r "repeat previous" is pressed
             If e.KeyCode = Keys.R And e.Alt = True And MyOrderSheet.Index > 0 Then
+                ' The old block is taken off first: under Mono, removing the block that holds the
+                ' focus checks it, and its order box would write its old order over the copy.
+                Me.Controls.Remove(ebEditBlock)
 
                 ' Avoid events from firing by manually setting values and calling "UpdateScreen"
                 ' Set the orders equal to each other
@@ -171,8 +177,8 @@ Public Class Main
                 ' Rebuilds the edit block from the copied values so the screen shows them.
                 UpdateScreen()
 
-                ' Set the focus back to the first control
-                ebEditBlock.Controls.Find("cboOrder", True)(0).Select()
+                ' Set the focus back to the first control (Focus, since Select gives it none under Mono)
+                ebEditBlock.Controls.Find("cboOrder", True)(0).Focus()
                 e.Handled = True
 
 
@@ -185,6 +191,45 @@ Public Class Main
         End Try
 
     End Sub
+
+    ''' <summary>
+    ''' Under Mono an Alt+letter puts the main window's menu into keyboard mode, and the menu then
+    ''' holds the keyboard, so the key-up of Alt+R and Alt+Enter would never reach Main_KeyUp. Their
+    ''' key-down is kept from the menu. A Tab is marked while it is handled.
+    ''' </summary>
+    Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+        If keyData = (Keys.Alt Or Keys.R) OrElse keyData = (Keys.Alt Or Keys.Enter) Then Return True
+        If (keyData And Not Keys.Shift) = Keys.Tab Then MarkTab()
+        Return MyBase.ProcessCmdKey(msg, keyData)
+    End Function
+
+    ''' <summary>
+    ''' Marks a Tab until the messages already waiting have been handled. Under Mono a field is also
+    ''' checked when a click or the window's activation moves the focus, before its LostFocus, so
+    ''' TabOut alone can't tell a Tab from those. That activation also clears the edit block's record
+    ''' of its focused field, and the Tab would then start from the order box: it is set again.
+    ''' </summary>
+    Private Sub MarkTab()
+        Helper.TabPressed = True
+        BeginInvoke(New MethodInvoker(Sub() Helper.TabPressed = False))
+        For Each Field As Control In ebEditBlock.Controls.Find("cboOrder", True)(0).Parent.Controls
+            If Field.Focused Then ebEditBlock.ActiveControl = Field
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A Tab that finds no visible field after the focused one, in the edit block, puts the focus on
+    ''' the block's help button; that checks the field, and its Validated handler then moves the
+    ''' focus where it belongs. Under Mono such a Tab would go on to the order list, where a refused
+    ''' field is checked again for each row and the list is left holding a control it does not hold.
+    ''' </summary>
+    Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
+        If (keyData And Not Keys.Shift) = Keys.Tab AndAlso (ActiveControl Is ebEditBlock OrElse ebEditBlock.Contains(ActiveControl)) Then
+            ActiveControl = ebEditBlock.Controls.Find("butHelp", True)(0)
+            Return True
+        End If
+        Return MyBase.ProcessDialogKey(keyData)
+    End Function
 
     Private Sub Main_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
@@ -288,7 +333,7 @@ Public Class Main
     End Sub
 
     Private Sub bniMoveNextItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bniMoveNextItem.Click
-        If ebEditBlock.Validate() = True Then
+        If ebEditBlock.ValidateChildren() = True Then
             MyOrderSheet.MoveNext()
             ebEditBlock.Controls.Find("cboOrder", True)(0).Focus()
         End If

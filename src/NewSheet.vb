@@ -111,6 +111,8 @@ Public Class NewSheet
 
         ' Runs every Validating handler; if any one cancels, the dialog stays open.
         If ValidateChildren() = True Then
+            updGame.Value = ShownNumber(updGame)
+            updTurn.Value = ShownNumber(updTurn)
 
             'create sheet name and save info
             Dim Sheet() = CountriesTable.Select("Country = '" & cboCountry.Text & "'"), SheetName As String = Sheet(0)(2), Filter As String

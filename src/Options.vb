@@ -67,7 +67,7 @@ Public Class Options
         If Me.Validate Then
             My.Settings.DefaultCountry = cboCountry.Text
             My.Settings.DefaultTech = cboTech.Text
-            My.Settings.DefaultGame = Convert.ToInt32(updGame.Value)
+            My.Settings.DefaultGame = Convert.ToInt32(ShownNumber(updGame))
             My.Settings.Account = CInt(txtAccount.Text)
             My.Settings.OpenLastSheet = cbxLoadOnStart.Checked
             My.Settings.SaveImportedSheet = cbxLoadOnImport.Checked

@@ -290,8 +290,9 @@ Public Class Order
                 ' Active repaints without checking Selected, so Selected is applied after it to
                 ' get the final colours.
                 .Active = Me.pvtActive
-                .Arguments = Me.pvtArguments
-                .Formats = Me.pvtFormats
+                ' The copy gets arrays of its own, so changing it leaves the original as it was.
+                .Arguments = Me.pvtArguments.Clone
+                .Formats = Me.pvtFormats.Clone
                 .HelpTopic = Me.pvtHelpTopic
                 .MyListBlockDouble = New ListBlockDouble(newOrder)
                 .MyListBlockSingle = New ListBlockSingle(newOrder)

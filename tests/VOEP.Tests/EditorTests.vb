@@ -28,6 +28,7 @@ Public Class EditorTests
         Assert.Equal({"xRedford is not a valid value for this field."}, Messages)
         Assert.Equal("xNorthgate", Editor.MyCurrentOrder.MyListBlockSingle.lblArgument1.Text)
 
+        TypeInto(Editor, "cboControl2", "")
         Run(Sub() Editor.bniMoveNextItem.PerformClick())
         Assert.Equal(Color.Orange, CType(Editor.MyOrderSheet.Orders(0), Order).MyListBlockSingle.lblNumber.BackColor)
     End Sub
@@ -66,6 +67,34 @@ Public Class EditorTests
         Run(Sub() Raise(Editor, "OnKeyUp", New KeyEventArgs(Keys.Enter Or Keys.Alt)))
         Assert.Equal(31, Editor.MyOrderSheet.Orders.Count)
         Assert.Equal(31, Editor.MyCurrentOrder.OrderNumber)
+
+        ' A refused field keeps Alt+Enter and Move next on the order.
+        TypeInto(Editor, "cboOrder", "Rail Move")
+        Block(Editor).Controls.Find("cboControl1", True)(0).Text = "7"
+        Run(Sub() Raise(Editor, "OnKeyUp", New KeyEventArgs(Keys.Enter Or Keys.Alt)), Reply(DialogResult.OK))
+        Assert.Equal({"7 is not a valid value for this field."}, Messages)
+        Run(Sub() Editor.bniMoveNextItem.PerformClick())
+        Assert.Equal({31, 31}, {Editor.MyOrderSheet.Orders.Count, CInt(Editor.MyCurrentOrder.OrderNumber)})
+    End Sub
+
+    <Fact>
+    Public Sub TabAndEnterMoveOnFromTheCheckedFieldAndACorrectedValueIsTaken()
+        Dim Editor As Main = NewSheetWindow(30)
+        Dim Field = Function(Name As String) Block(Editor).Controls.Find(Name, True)(0)
+        Run(Sub() Field("cboOrder").Focus())
+        Field("cboOrder").Text = "Build Air Unit"
+        Run(Sub() PressTab(Field("cboOrder")))
+        Assert.Same(Field("cboControl1"), Block(Editor).ActiveControl)
+        Field("cboControl1").Text = "xnorthgate"
+        Run(Sub() Raise(Editor, "OnKeyUp", New KeyEventArgs(Keys.Enter)))
+        Assert.Same(Field("cboControl2"), Block(Editor).ActiveControl)
+
+        Field("cboControl2").Text = "Eagle Bombers"
+        Run(Sub() PressTab(Field("cboControl2")), Reply(DialogResult.OK))
+        Assert.Equal({"Eagle Bombers is not a valid value for this field."}, Messages)
+        Field("cboControl2").Text = "Eagle Fighters"
+        Run(Sub() PressTab(Field("cboControl2")))
+        Assert.Equal({"BAU", "xNorthgate", "Eagle Fighters"}, {Editor.MyCurrentOrder.OrderCode, Editor.MyCurrentOrder.Arguments(1), Editor.MyCurrentOrder.Arguments(2)})
     End Sub
 
     <Fact>
@@ -88,10 +117,8 @@ Public Class EditorTests
         Dim Editor As Main = NewSheetWindow(30)
         TypeInto(Editor, "cboOrder", "Build Ground Unit")
         TypeInto(Editor, "cboControl1", "xnorthgate")
-        ' The second order is reached from the list, which leaves the focus outside the order
-        ' block that Alt+R replaces: Mono checks a removed control that held the focus.
-        Run(Sub() Raise(CType(Editor.MyOrderSheet.Orders(1), Order).MyListBlockSingle.lblArgument1, "OnDoubleClick", EventArgs.Empty))
-        Run(Sub() Raise(Editor, "OnKeyUp", New KeyEventArgs(Keys.R Or Keys.Alt)))
+        Run(Sub() Editor.bniMoveNextItem.PerformClick())
+        Run(Sub() MainWindowOf(Editor).mitRepeat.PerformClick())
         Assert.Equal({"BGU", "xNorthgate"}, {Editor.MyCurrentOrder.OrderCode, Editor.MyCurrentOrder.Arguments(1)})
     End Sub
 
@@ -110,14 +137,21 @@ Public Class EditorTests
         Assert.True(Row(2).mitInsertCopied.Enabled)
         Run(Sub() Row(2).mitInsertCopied.PerformClick())
         Assert.Equal({"RAI", "", "RAI", ""}, Orders.Cast(Of Order).Take(4).Select(Function(o) o.OrderCode))
+        Run(Sub() Raise(Row(2).lblArgument1, "OnDoubleClick", EventArgs.Empty))
+        TypeInto(Editor, "cboControl1", "xnorthgate")
+        Assert.Equal({"xNorthgate", ""}, {CType(Orders(2), Order).Arguments(1), First.Arguments(1)})
 
         Run(Sub() Row(0).mitInsertNew.PerformClick())
         Assert.Equal(32, Orders.Count)
         Run(Sub() Row(0).mitRemove.PerformClick())
         Assert.Same(First, Orders(0))
 
-        Helper.Dragging = True
-        Run(Sub() Raise(Row(5).lblNumber, "OnDragDrop", New DragEventArgs(New DataObject(First), 0, 0, 0, DragDropEffects.Move, DragDropEffects.Move)))
+        ' While the drag from the number lasts, the order is dropped on the sixth row.
+        Row(5).BeginInvoke(New MethodInvoker(Sub()
+                                                 Raise(Row(5).lblNumber, "OnDragDrop", New DragEventArgs(New DataObject(First), 0, 0, 0, DragDropEffects.Move, DragDropEffects.Move))
+                                                 EndDrag()
+                                             End Sub))
+        Run(Sub() Raise(Row(0).lblNumber, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
         Assert.Same(First, Orders(5))
         Assert.Equal(6, First.OrderNumber)
 

@@ -68,12 +68,15 @@ Public Class MainWindowTests
                                    Dialog.txtAccount.Text = "12a"
                                    Leave(Dialog.txtAccount, Reply(DialogResult.OK))
                                    Dialog.txtAccount.Text = "12"
+                                   Dialog.updGame.Text = "5"
+                                   Assert.Equal(5D, Dialog.updGame.Value)
+                                   Dialog.updGame.Text = "9"
                                    Dialog.butOK.PerformClick()
                                End Sub))
         Assert.Equal("Aldoria American True", Shown)
         Assert.Equal({"12a is not a valid value for this field."}, Messages)
         Assert.Equal(90, Settings.DefaultOrders)
-        Assert.Equal(12, Settings.Account)
+        Assert.Equal({12, 9}, {Settings.Account, Settings.DefaultGame})
         Assert.True(Settings.OpenLastSheet)
     End Sub
 

@@ -35,7 +35,10 @@ Public Class SheetJobsTests
                                     Run(Sub() Dialog.butOK.PerformClick(), Reply(DialogResult.OK))
                                     Dialog.cboCountry.Text = "istria minor"
                                     Dialog.cboTech.Text = "German"
-                                    Dialog.updTurn.Value = 12
+                                    ' A number typed in twice: the box shows the second.
+                                    Dialog.updTurn.Text = "9"
+                                    Assert.Equal(9D, Dialog.updTurn.Value)
+                                    Dialog.updTurn.Text = "12"
                                     Dialog.butOK.PerformClick()
                                 End Sub))
         Assert.Equal({"Atlantis is not a valid value for this field."}, Messages)
@@ -79,7 +82,9 @@ Public Class SheetJobsTests
         Settings.SaveImportedSheet = True
         Run(Sub() MainWindowOf(Editor).mitImport.PerformClick(), ChooseFile(TurnFile),
             OnForm(Of ImportSheet)(Sub(Dialog)
-                                       Dialog.updTurn.Value = 2
+                                       Dialog.updTurn.Text = "5"
+                                       Assert.Equal(5D, Dialog.updTurn.Value)
+                                       Dialog.updTurn.Text = "2"
                                        Dialog.cboTech.SelectedItem = "American"
                                        Dialog.butOK.PerformClick()
                                    End Sub), Reply(DialogResult.OK))
@@ -153,6 +158,12 @@ Public Class SheetJobsTests
         Assert.Equal({"Do you wish to save Aldoria 1 Turn 1?", "Orders saved succesfully."}, Messages)
         Assert.Equal("ALDOR001TP001", IndexRows().Single()("TableName"))
         Assert.True(Editor.IsDisposed)
+
+        ' The main window's close box asks once for a changed sheet, and the program ends.
+        Dim MainWindow As MDIParent = MainWindowOf(SheetWithAnOrder(30))
+        Run(Sub() MainWindow.Close(), Reply(DialogResult.Yes), Reply(DialogResult.OK))
+        Assert.Equal({"Do you wish to save Aldoria 1 Turn 1?", "Orders saved succesfully."}, Messages)
+        Assert.True(MainWindow.IsDisposed)
     End Sub
 
 End Class

@@ -229,6 +229,22 @@ Friend Module TestHost
     End Sub
 
     ''' <summary>
+    ''' Presses Tab in the focused control, as the keyboard does: the key goes through the window's
+    ''' command and dialog keys.
+    ''' </summary>
+    Public Sub PressTab(ByVal Focused As Control)
+        Focused.PreProcessMessage(Message.Create(Focused.Handle, &H100, New IntPtr(Keys.Tab), IntPtr.Zero))
+    End Sub
+
+    ''' <summary>
+    ''' Ends Mono's drag loop, as releasing the mouse button does.
+    ''' </summary>
+    Public Sub EndDrag()
+        Dim Dnd As Object = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("Dnd", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        Dnd.GetType.GetField("tracking", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(Dnd, False)
+    End Sub
+
+    ''' <summary>
     ''' Raises a protected event method of a control, such as OnKeyUp or OnDoubleClick.
     ''' </summary>
     Public Sub Raise(ByVal Target As Control, ByVal Method As String, ByVal Args As EventArgs)
