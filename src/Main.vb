@@ -221,7 +221,7 @@ Public Class Main
     ''' A Tab that finds no visible field after the focused one, in the edit block, puts the focus on
     ''' the block's help button; that checks the field, and its Validated handler then moves the
     ''' focus where it belongs. Under Mono such a Tab would go on to the order list, where a refused
-    ''' field is checked again for each row and the list is left holding a control it does not hold.
+    ''' field is checked again for each row and the list is left pointing at a control outside it.
     ''' </summary>
     Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
         If (keyData And Not Keys.Shift) = Keys.Tab AndAlso (ActiveControl Is ebEditBlock OrElse ebEditBlock.Contains(ActiveControl)) Then
