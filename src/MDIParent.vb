@@ -177,11 +177,7 @@ Public Class MDIParent
     ''' </summary>
     Protected Overrides Sub WndProc(ByRef m As Message)
         Const WM_CLOSE As Integer = &H10
-        If m.Msg = WM_CLOSE Then
-            For Each FrmMdiChirld As Form In Me.MdiChildren
-                FrmMdiChirld.Close()
-            Next
-        End If
+        If m.Msg = WM_CLOSE Then mitCloseAll_Click(Me, EventArgs.Empty)
         MyBase.WndProc(m)
     End Sub
 
