@@ -31,6 +31,10 @@ Public Class Main
             ttpToolTip.SetToolTip(butInsert, "Insert Order")
             ttpToolTip.SetToolTip(butRemove, "Remove Order")
 
+            ' Under Mono a tool strip sizes a text box to its text, which left the position box 1
+            ' pixel wide; it keeps its designed width, as on Windows.
+            bniPosition.TextBox.MinimumSize = New Size(40, 0)
+
             ' Default to first order
             UpdateScreen()
             ' Change form title
@@ -174,6 +178,8 @@ Public Class Main
 
                 ' Changes to arguments: trigger formatupdates, re-update display
                 MyCurrentOrder.UpdateFormats(1)
+                ' A repeat flags the sheet as changed, as Insert and Remove do.
+                MyOrderSheet.HasChanges = True
                 ' Rebuilds the edit block from the copied values so the screen shows them.
                 UpdateScreen()
 
@@ -222,9 +228,11 @@ Public Class Main
     ''' the block's help button; that checks the field, and its Validated handler then moves the
     ''' focus where it belongs. Under Mono such a Tab would go on to the order list, where a refused
     ''' field is checked again for each row and the list is left pointing at a control outside it.
+    ''' A Tab from the position box goes there too: a refused number left the list pointing at the
+    ''' box, and the next activation of the window threw.
     ''' </summary>
     Protected Overrides Function ProcessDialogKey(ByVal keyData As Keys) As Boolean
-        If (keyData And Not Keys.Shift) = Keys.Tab AndAlso (ActiveControl Is ebEditBlock OrElse ebEditBlock.Contains(ActiveControl)) Then
+        If (keyData And Not Keys.Shift) = Keys.Tab AndAlso (ActiveControl Is ebEditBlock OrElse ebEditBlock.Contains(ActiveControl) OrElse bniPosition.Focused) Then
             ActiveControl = ebEditBlock.Controls.Find("butHelp", True)(0)
             Return True
         End If
@@ -360,10 +368,12 @@ Public Class Main
         '               - http://www.dreamincode.net/forums/index.php?showtopic=84928 (TextBox Validation)
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
 
-        If Not IsNumeric(sender.Text) OrElse CInt(sender.Text) < 1 OrElse CInt(sender.Text) > MyOrderSheet.Orders.Count + 1 Then
-            ' Accepts 1 to Orders.Count + 1. With 10 orders, 11 passes and 12 is rejected.
+        If Not IsNumeric(sender.Text) OrElse CInt(sender.Text) < 1 OrElse CInt(sender.Text) > MyOrderSheet.Orders.Count + MyOrderSheet.CountDoubleOrders() + 1 Then
+            ' Accepts 1 to the last order's number + 1, a double order holding two. With 10 orders,
+            ' one of them double, 12 passes and 13 is rejected.
             ' Cancelling keeps focus in the box and selects the text for retyping.
-            MessageBox.Show(sender.Text & " is not a valid order number.", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If Not Helper.ValidationError Then MessageBox.Show(sender.Text & " is not a valid order number.", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Helper.ValidationError = True
             e.Cancel = True
             sender.Select(0, sender.Text.Length)
         End If

@@ -513,10 +513,17 @@ Public Class OrderSheet
     End Sub
 
     ''' <summary>
-    ''' Number counts from 1, as the position box shows it, and Index from 0.
+    ''' Goes to the order with that number, as the position box and the list show it: a double order
+    ''' holds its number and the next. One past the last number adds an order at the end.
     ''' </summary>
     Public Sub MoveTo(ByVal Number As Short)
-        Index = Number - 1
+        If Number > Orders.Count + CountDoubleOrders() Then Orders.Add(New Order(Me, Number))
+        For i As Short = Orders.Count - 1 To 0 Step -1
+            If Orders(i).OrderNumber <= Number Then
+                Index = i
+                Exit Sub
+            End If
+        Next
     End Sub
 
     ''' <summary>
@@ -646,6 +653,8 @@ Public Class OrderSheet
     Public Sub Remove(ByVal intNum As Short)
         Try
             Orders.RemoveAt(intNum)
+            ' As in Remove(), the index stays inside the list when the last order was current.
+            If pvtIndex >= Orders.Count Then pvtIndex = Orders.Count - 1
             UpdateActive()
             Renumber()
 

@@ -47,6 +47,18 @@ Public Class EditorTests
         Assert.Equal(2, Editor.MyOrderSheet.Orders(1).OrderNumber)
     End Sub
 
+    ''' <summary>
+    ''' Types a number into the position box and presses Enter, as a user does.
+    ''' </summary>
+    Private Sub EnterPosition(ByVal Editor As Main, ByVal Number As String, ParamArray Answers() As Func(Of Form, Boolean))
+        Run(Sub()
+                Editor.bniPosition.Focus()
+                Editor.bniPosition.Text = Number
+                Raise(Editor, "OnKeyUp", New KeyEventArgs(Keys.D0))
+                Raise(Editor, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+            End Sub, Answers)
+    End Sub
+
     <Fact>
     Public Sub NavigationWrapsGoesToANumberAndAltEnterAddsPastTheLast()
         Dim Editor As Main = NewSheetWindow(30)
@@ -55,18 +67,21 @@ Public Class EditorTests
         Run(Sub() Editor.bniMoveNextItem.PerformClick())
         Assert.Equal(1, Editor.MyCurrentOrder.OrderNumber)
 
-        Editor.bniPosition.Text = "5"
-        Leave(Editor.bniPosition.TextBox)
-        Assert.Equal(5, Editor.MyCurrentOrder.OrderNumber)
+        ' With order 1 double the list reads 1, 3, 4 …, and the box goes to the order it shows.
+        Run(Sub() CType(Block(Editor), EditBlockSingle).butDouble.PerformClick())
+        EnterPosition(Editor, "5")
+        Assert.Equal({4, 5}, {Editor.MyOrderSheet.Index + 1, CInt(Editor.MyCurrentOrder.OrderNumber)})
         Assert.Equal("5", Editor.bniPosition.Text)
-        Editor.bniPosition.Text = "32"
-        Leave(Editor.bniPosition.TextBox, Reply(DialogResult.OK))
-        Assert.Equal({"32 is not a valid order number."}, Messages)
+        EnterPosition(Editor, "33", Reply(DialogResult.OK))
+        Assert.Equal({"33 is not a valid order number."}, Messages)
+        EnterPosition(Editor, "32")
+        Assert.Equal({31, 32}, {Editor.MyOrderSheet.Orders.Count, CInt(Editor.MyCurrentOrder.OrderNumber)})
+        EnterPosition(Editor, "1")
+        Run(Sub() CType(Block(Editor), EditBlockDouble).butSingle.PerformClick())
 
         Run(Sub() Editor.bniMoveLastItem.PerformClick())
         Run(Sub() Raise(Editor, "OnKeyUp", New KeyEventArgs(Keys.Enter Or Keys.Alt)))
-        Assert.Equal(31, Editor.MyOrderSheet.Orders.Count)
-        Assert.Equal(31, Editor.MyCurrentOrder.OrderNumber)
+        Assert.Equal({32, 32}, {Editor.MyOrderSheet.Orders.Count, CInt(Editor.MyCurrentOrder.OrderNumber)})
 
         ' A refused field keeps Alt+Enter and Move next on the order.
         TypeInto(Editor, "cboOrder", "Rail Move")
@@ -74,7 +89,7 @@ Public Class EditorTests
         Run(Sub() Raise(Editor, "OnKeyUp", New KeyEventArgs(Keys.Enter Or Keys.Alt)), Reply(DialogResult.OK))
         Assert.Equal({"7 is not a valid value for this field."}, Messages)
         Run(Sub() Editor.bniMoveNextItem.PerformClick())
-        Assert.Equal({31, 31}, {Editor.MyOrderSheet.Orders.Count, CInt(Editor.MyCurrentOrder.OrderNumber)})
+        Assert.Equal({32, 32}, {Editor.MyOrderSheet.Orders.Count, CInt(Editor.MyCurrentOrder.OrderNumber)})
     End Sub
 
     <Fact>
@@ -118,8 +133,11 @@ Public Class EditorTests
         TypeInto(Editor, "cboOrder", "Build Ground Unit")
         TypeInto(Editor, "cboControl1", "xnorthgate")
         Run(Sub() Editor.bniMoveNextItem.PerformClick())
+        SaveSheet(Editor)
         Run(Sub() MainWindowOf(Editor).mitRepeat.PerformClick())
         Assert.Equal({"BGU", "xNorthgate"}, {Editor.MyCurrentOrder.OrderCode, Editor.MyCurrentOrder.Arguments(1)})
+        ' The repeat is a change: closing asks to save.
+        Run(Sub() Editor.Close(), Reply(DialogResult.No))
     End Sub
 
     <Fact>
@@ -157,6 +175,13 @@ Public Class EditorTests
 
         Run(Sub() Raise(Row(7).lblArgument2, "OnDoubleClick", EventArgs.Empty))
         Assert.Equal(7, Editor.MyOrderSheet.Index)
+
+        ' With the last order current, Remove from a row's menu keeps the index inside the list.
+        Run(Sub() Editor.bniMoveLastItem.PerformClick())
+        Run(Sub() Row(3).mitRemove.PerformClick())
+        Assert.Equal(Enumerable.Range(1, 30), Orders.Cast(Of Order).Select(Function(o) CInt(o.OrderNumber)))
+        Run(Sub() Editor.bniMoveNextItem.PerformClick())
+        Assert.Equal(1, Editor.MyCurrentOrder.OrderNumber)
     End Sub
 
 End Class
