@@ -48,7 +48,8 @@ Public Class EditorTests
     End Sub
 
     ''' <summary>
-    ''' Types a number into the position box and presses Enter, as a user does.
+    ''' Types a number into the position box and presses Enter, as a user does: the release of the
+    ''' last digit typed comes before the Enter.
     ''' </summary>
     Private Sub EnterPosition(ByVal Editor As Main, ByVal Number As String, ParamArray Answers() As Func(Of Form, Boolean))
         Run(Sub()
