@@ -139,8 +139,9 @@ Public Class Main
                     If ebEditBlock.ValidateChildren Then
                         ' Index is zero-based while order numbers start at 1, so on the last order
                         ' a new one is appended before stepping. For example, with 5 orders at
-                        ' Index 4, order 6 is added, and MoveNext then always has a target.
-                        If MyOrderSheet.Index = MyOrderSheet.Orders.Count - 1 Then MyOrderSheet.Orders.Add(New Order(MyOrderSheet, MyOrderSheet.Orders.Count + 1))
+                        ' Index 4, order 6 is added (7 if one of them is double, as it holds two
+                        ' numbers), and MoveNext then always has a target.
+                        If MyOrderSheet.Index = MyOrderSheet.Orders.Count - 1 Then MyOrderSheet.Orders.Add(New Order(MyOrderSheet, MyOrderSheet.Orders.Count + MyOrderSheet.CountDoubleOrders() + 1))
                         MyOrderSheet.MoveNext()
                         ' After moving, focus returns to the order combobox of the newly built
                         ' edit block. Under Mono, Select gives the new block no focus; Focus does.
@@ -376,11 +377,21 @@ Public Class Main
             Helper.ValidationError = True
             e.Cancel = True
             sender.Select(0, sender.Text.Length)
+            ' Under Mono, a click into the edit block that is refused here leaves the block pointing
+            ' at the box, and the window's next activation then throws. Once that focus change is
+            ' done the window points at the box itself, as it already does on Windows.
+            BeginInvoke(New MethodInvoker(Sub() ActiveControl = bniPosition.Control))
         End If
 
     End Sub
 
     Private Sub bniPosition_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles bniPosition.Validated
+        ' Under Mono, a click that leaves the box checks it from inside the edit block's focus change,
+        ' before the window knows that the box has lost the focus, so a Focus made here checks the
+        ' box again, without end. The move is made once the focus change under way is done, unless
+        ' the window has been closed meanwhile (closing checks the box too).
+        BeginInvoke(New MethodInvoker(Sub()
+        If IsDisposed Then Exit Sub
         If ebEditBlock.ValidateChildren() = True Then
             ' An empty Text skips MoveTo, which keeps CInt from failing on "". Focus still returns
             ' to the order combobox.
@@ -389,6 +400,7 @@ Public Class Main
             End If
             ebEditBlock.Controls.Find("cboOrder", True)(0).Focus()
         End If
+        End Sub))
     End Sub
 
 

@@ -48,15 +48,15 @@ Public Class EditorTests
     End Sub
 
     ''' <summary>
-    ''' Types a number into the position box and presses Enter, as a user does: the release of the
-    ''' last digit typed comes before the Enter.
+    ''' Types a number into the position box and leaves it, as a user does: the release of the last
+    ''' digit typed comes first, then Enter, or a click into the order box.
     ''' </summary>
-    Private Sub EnterPosition(ByVal Editor As Main, ByVal Number As String, ParamArray Answers() As Func(Of Form, Boolean))
+    Private Sub EnterPosition(ByVal Editor As Main, ByVal Number As String, ByVal ByClick As Boolean, ParamArray Answers() As Func(Of Form, Boolean))
         Run(Sub()
                 Editor.bniPosition.Focus()
                 Editor.bniPosition.Text = Number
                 Raise(Editor, "OnKeyUp", New KeyEventArgs(Keys.D0))
-                Raise(Editor, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+                If ByClick Then Block(Editor).Controls.Find("cboOrder", True)(0).Focus() Else Raise(Editor, "OnKeyUp", New KeyEventArgs(Keys.Enter))
             End Sub, Answers)
     End Sub
 
@@ -70,19 +70,29 @@ Public Class EditorTests
 
         ' With order 1 double the list reads 1, 3, 4 …, and the box goes to the order it shows.
         Run(Sub() CType(Block(Editor), EditBlockSingle).butDouble.PerformClick())
-        EnterPosition(Editor, "5")
+        EnterPosition(Editor, "5", False)
         Assert.Equal({4, 5}, {Editor.MyOrderSheet.Index + 1, CInt(Editor.MyCurrentOrder.OrderNumber)})
         Assert.Equal("5", Editor.bniPosition.Text)
-        EnterPosition(Editor, "33", Reply(DialogResult.OK))
+        EnterPosition(Editor, "33", False, Reply(DialogResult.OK))
         Assert.Equal({"33 is not a valid order number."}, Messages)
-        EnterPosition(Editor, "32")
+        EnterPosition(Editor, "32", False)
         Assert.Equal({31, 32}, {Editor.MyOrderSheet.Orders.Count, CInt(Editor.MyCurrentOrder.OrderNumber)})
-        EnterPosition(Editor, "1")
-        Run(Sub() CType(Block(Editor), EditBlockDouble).butSingle.PerformClick())
 
-        Run(Sub() Editor.bniMoveLastItem.PerformClick())
+        ' Left by a click, the box moves once and the focus is in the order box; a refused number
+        ' keeps the focus in the box when the window is activated again.
+        EnterPosition(Editor, "6", True)
+        Assert.Equal(6, Editor.MyCurrentOrder.OrderNumber)
+        Assert.True(Block(Editor).Controls.Find("cboOrder", True)(0).Focused)
+        EnterPosition(Editor, "abc", True, Reply(DialogResult.OK))
+        Assert.Equal({"abc is not a valid order number."}, Messages)
+        Run(Sub() Editor.Focus())
+        Assert.True(Editor.bniPosition.Focused)
+
+        ' Alt+Enter on the last order numbers the new one past it, and the sheet saves.
+        EnterPosition(Editor, "32", True)
         Run(Sub() Raise(Editor, "OnKeyUp", New KeyEventArgs(Keys.Enter Or Keys.Alt)))
-        Assert.Equal({32, 32}, {Editor.MyOrderSheet.Orders.Count, CInt(Editor.MyCurrentOrder.OrderNumber)})
+        Assert.Equal({32, 33}, {Editor.MyOrderSheet.Orders.Count, CInt(Editor.MyCurrentOrder.OrderNumber)})
+        SaveSheet(Editor)
 
         ' A refused field keeps Alt+Enter and Move next on the order.
         TypeInto(Editor, "cboOrder", "Rail Move")
@@ -90,7 +100,7 @@ Public Class EditorTests
         Run(Sub() Raise(Editor, "OnKeyUp", New KeyEventArgs(Keys.Enter Or Keys.Alt)), Reply(DialogResult.OK))
         Assert.Equal({"7 is not a valid value for this field."}, Messages)
         Run(Sub() Editor.bniMoveNextItem.PerformClick())
-        Assert.Equal({32, 32}, {Editor.MyOrderSheet.Orders.Count, CInt(Editor.MyCurrentOrder.OrderNumber)})
+        Assert.Equal({32, 33}, {Editor.MyOrderSheet.Orders.Count, CInt(Editor.MyCurrentOrder.OrderNumber)})
     End Sub
 
     <Fact>

@@ -153,6 +153,13 @@ Public Class SheetJobsTests
 
     <Fact>
     Public Sub ClosingAChangedSheetAsksToSaveIt()
+        ' An unchanged sheet closes without a question, with a number typed in the position box too.
+        Dim Unchanged As Main = NewSheetWindow(30)
+        Run(Sub() Unchanged.bniPosition.Focus())
+        Unchanged.bniPosition.Text = "5"
+        Run(Sub() MainWindowOf(Unchanged).mitClose.PerformClick())
+        Assert.Empty(Messages)
+
         Dim Editor As Main = SheetWithAnOrder(30)
         Run(Sub() MainWindowOf(Editor).mitClose.PerformClick(), Reply(DialogResult.Yes), Reply(DialogResult.OK))
         Assert.Equal({"Do you wish to save Aldoria 1 Turn 1?", "Orders saved succesfully."}, Messages)
