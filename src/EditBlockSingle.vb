@@ -23,8 +23,10 @@ Public Class EditBlockSingle
         ' An empty order is accepted. Any other text must be in the autocomplete list.
         If sender.Text <> "" And Not Helper.OrderAutoCompleteList.Contains(sender.Text) Then
             ' Under Mono it is checked again when the window is activated (see cboControl_Validating).
-            If Not Helper.ValidationError Then MessageBox.Show(sender.Text & " is not a valid value for this field.", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Helper.ValidationError = True
+            If Not Helper.ValidationError Then
+                Helper.ValidationError = True
+                MessageBox.Show(sender.Text & " is not a valid value for this field.", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
             e.Cancel = True
             sender.Select(0, sender.Text.Length)
         End If
@@ -50,10 +52,13 @@ Public Class EditBlockSingle
         ' Tag holds the field number 1 to 17 as text. It indexes both Arguments and Formats.
         If Not ParentOrder.IsArgValid(sender.Tag, sender.Text, ParentOrder.Formats(sender.Tag), True) Then
             ' Under Mono the focused field is checked again each time the window is activated, so
-            ' also when the message closes: until a key is released (Main_KeyUp clears the flag) it
-            ' is refused without another message.
-            If Not Helper.ValidationError Then MessageBox.Show(sender.Text & " is not a valid value for this field.", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Helper.ValidationError = True
+            ' also when the message closes, and while it is open when a close has checked the
+            ' position box, whose move checks the block: until a key is released (Main_KeyUp clears
+            ' the flag) it is refused without another message.
+            If Not Helper.ValidationError Then
+                Helper.ValidationError = True
+                MessageBox.Show(sender.Text & " is not a valid value for this field.", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
             e.Cancel = True
             sender.Select(0, sender.Text.Length)
         End If

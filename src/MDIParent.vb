@@ -173,11 +173,15 @@ Public Class MDIParent
     ''' <summary>
     ''' The close box ends as File > Exit does: the editors are closed first. Under Mono, closing the
     ''' main window asks each editor (which disposes a changed sheet) and then still checks the
-    ''' editors' fields against that sheet, before it asks again.
+    ''' editors' fields against that sheet, before it asks again. So an editor that a refused field
+    ''' keeps open keeps the main window open here, as the field's check does on Windows.
     ''' </summary>
     Protected Overrides Sub WndProc(ByRef m As Message)
         Const WM_CLOSE As Integer = &H10
-        If m.Msg = WM_CLOSE Then mitCloseAll_Click(Me, EventArgs.Empty)
+        If m.Msg = WM_CLOSE Then
+            mitCloseAll_Click(Me, EventArgs.Empty)
+            If MdiChildren.Length > 0 Then Exit Sub
+        End If
         MyBase.WndProc(m)
     End Sub
 

@@ -251,6 +251,8 @@ Public Class Main
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
 
         Try
+            ' A refused field or position number has cancelled the close: nothing is asked.
+            If e.Cancel Then Exit Sub
             If Not MyOrderSheet Is Nothing Then
                 If MyOrderSheet.HasChanges Then
                     If MessageBox.Show("Do you wish to save " & Text & "?", _
@@ -259,7 +261,7 @@ Public Class Main
                         MyOrderSheet.Save()
                     End If
                     ' The sheet is disposed whether the user answers Yes or No, but only when
-                    ' there were changes. Closing is never cancelled.
+                    ' there were changes. The question itself never cancels the close.
                     MyOrderSheet.Dispose()
                 End If
             End If

@@ -166,11 +166,29 @@ Public Class SheetJobsTests
         Assert.Equal("ALDOR001TP001", IndexRows().Single()("TableName"))
         Assert.True(Editor.IsDisposed)
 
-        ' The main window's close box asks once for a changed sheet, and the program ends.
-        Dim MainWindow As MDIParent = MainWindowOf(SheetWithAnOrder(30))
+        ' A refused field stops File > Close and File > Exit with its message alone, and the sheet
+        ' keeps its orders. Corrected, the main window's close box asks once, and the program ends.
+        Editor = NewSheetWindow(30)
+        TypeInto(Editor, "cboOrder", "Move Army")
+        TypeInto(Editor, "cboControl1", "westmoor")
+        Dim MainWindow As MDIParent = MainWindowOf(Editor)
+        Dim Field As Control = Block(Editor).Controls.Find("cboControl2", True)(0)
+        Run(Sub() Field.Focus())
+        Field.Text = "eastvale"
+        For Each Item As ToolStripMenuItem In {MainWindow.mitClose, MainWindow.mitExit}
+            Run(Sub() Item.PerformClick())
+            Assert.Equal({"eastvale is not a valid value for this field."}, Messages)
+            Assert.False(Editor.MyCurrentOrder.MyListBlockSingle.IsDisposed)
+            ' A key released ends the refusal's silence, as typing does.
+            Raise(Editor, "OnKeyUp", New KeyEventArgs(Keys.D0))
+        Next
+        Field.Text = "southmere"
         Run(Sub() MainWindow.Close(), Reply(DialogResult.Yes), Reply(DialogResult.OK))
         Assert.Equal({"Do you wish to save Aldoria 1 Turn 1?", "Orders saved succesfully."}, Messages)
         Assert.True(MainWindow.IsDisposed)
+        Call New SheetsDataSetTableAdapters.IndexTableTableAdapter().Fill(Helper.IndexTable)
+        Dim Saved As Order = CType(SheetFactory.OpenSheet("ALDOR001TP001").Orders(0), Order)
+        Assert.Equal({"MOV", "Westmoor", "Southmere"}, {Saved.OrderCode, Saved.Arguments(1), Saved.Arguments(2)})
     End Sub
 
 End Class
