@@ -39,10 +39,7 @@ Public Class EditBlockDouble
         ' An empty order name is accepted; any other text must match an entry in the list exactly.
         If Not sender.Text = "" And Not OrderAutoCompleteList.Contains(sender.Text) Then
             ' Under Mono it is checked again when the window is activated (see cboControl_Validating).
-            If Not ValidationError Then
-                ValidationError = True
-                MessageBox.Show(sender.Text & " is not a valid value for this field.", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            End If
+            Refuse(sender.Text & " is not a valid value for this field.")
             e.Cancel = True
             sender.Select(0, sender.Text.Length)
         End If
@@ -97,13 +94,9 @@ Public Class EditBlockDouble
         ' check.
         If Not ParentOrder.IsArgValid(sender.Tag, sender.Text, ParentOrder.Formats(sender.Tag), True) Then
             ' Under Mono the focused field is checked again each time the window is activated, so
-            ' also when the message closes, and while it is open when a close has checked the
-            ' position box, whose move checks the block: until a key is released (Main_KeyUp clears
-            ' the flag) it is refused without another message.
-            If Not ValidationError Then
-                ValidationError = True
-                MessageBox.Show(sender.Text & " is not a valid value for this field.", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            End If
+            ' also when the message closes: until a key is released it is refused without another
+            ' message (see Helper.Refuse).
+            Refuse(sender.Text & " is not a valid value for this field.")
             e.Cancel = True
             sender.Select(0, sender.Text.Length)
         End If

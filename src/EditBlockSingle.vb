@@ -23,10 +23,7 @@ Public Class EditBlockSingle
         ' An empty order is accepted. Any other text must be in the autocomplete list.
         If sender.Text <> "" And Not Helper.OrderAutoCompleteList.Contains(sender.Text) Then
             ' Under Mono it is checked again when the window is activated (see cboControl_Validating).
-            If Not Helper.ValidationError Then
-                Helper.ValidationError = True
-                MessageBox.Show(sender.Text & " is not a valid value for this field.", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            End If
+            Helper.Refuse(sender.Text & " is not a valid value for this field.")
             e.Cancel = True
             sender.Select(0, sender.Text.Length)
         End If
@@ -52,13 +49,9 @@ Public Class EditBlockSingle
         ' Tag holds the field number 1 to 17 as text. It indexes both Arguments and Formats.
         If Not ParentOrder.IsArgValid(sender.Tag, sender.Text, ParentOrder.Formats(sender.Tag), True) Then
             ' Under Mono the focused field is checked again each time the window is activated, so
-            ' also when the message closes, and while it is open when a close has checked the
-            ' position box, whose move checks the block: until a key is released (Main_KeyUp clears
-            ' the flag) it is refused without another message.
-            If Not Helper.ValidationError Then
-                Helper.ValidationError = True
-                MessageBox.Show(sender.Text & " is not a valid value for this field.", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            End If
+            ' also when the message closes: until a key is released it is refused without another
+            ' message (see Helper.Refuse).
+            Helper.Refuse(sender.Text & " is not a valid value for this field.")
             e.Cancel = True
             sender.Select(0, sender.Text.Length)
         End If

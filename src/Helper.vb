@@ -283,6 +283,18 @@ Module Helper
     End Function
 
     ''' <summary>
+    ''' Shows the message of an editor's refused value, unless a refusal already stands (Main_KeyUp
+    ''' ends it when a key is released). It stands before the message shows: under Mono the message's
+    ''' own loop can check the field again (a close checks the position box too, and its move the
+    ''' block).
+    ''' </summary>
+    Public Sub Refuse(ByVal Text As String)
+        If ValidationError Then Exit Sub
+        ValidationError = True
+        MessageBox.Show(Text, "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+    End Sub
+
+    ''' <summary>
     ''' The number that a number box shows, within its Minimum and Maximum. Under Mono, once the box
     ''' has written the text it already showed, the next one-character edit is not taken as the
     ''' user's, and Value keeps the old number.

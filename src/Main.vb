@@ -375,8 +375,7 @@ Public Class Main
             ' Accepts 1 to the last order's number + 1, a double order holding two. With 10 orders,
             ' one of them double, 12 passes and 13 is rejected.
             ' Cancelling keeps focus in the box and selects the text for retyping.
-            If Not Helper.ValidationError Then MessageBox.Show(sender.Text & " is not a valid order number.", "Error!", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Helper.ValidationError = True
+            Helper.Refuse(sender.Text & " is not a valid order number.")
             e.Cancel = True
             sender.Select(0, sender.Text.Length)
             ' Under Mono, a click into the edit block that is refused here leaves the block pointing
