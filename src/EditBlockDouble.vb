@@ -178,7 +178,7 @@ Public Class EditBlockDouble
                                                                                         cboControl27.LostFocus, cboControl28.LostFocus, _
                                                                                         cboControl29.LostFocus, cboControl30.LostFocus, _
                                                                                         cboControl31.LostFocus, cboControl32.LostFocus, _
-                                                                                        cboControl33.LostFocus, cboControl34.LostFocus
+                                                                                        cboControl33.LostFocus, cboControl34.LostFocus, cboOrder.LostFocus
         ' This flips the flag rather than setting it. A LostFocus between GotFocus and Validated
         ' turns it False, and Validated then leaves focus where it is.
         TabOut = Not TabOut
@@ -200,8 +200,9 @@ Public Class EditBlockDouble
                                                                                         cboControl27.GotFocus, cboControl28.GotFocus, _
                                                                                         cboControl29.GotFocus, cboControl30.GotFocus, _
                                                                                         cboControl31.GotFocus, cboControl32.GotFocus, _
-                                                                                        cboControl33.GotFocus, cboControl34.GotFocus
-        ' Entering any argument field makes the next Validated move focus by itself again.
+                                                                                        cboControl33.GotFocus, cboControl34.GotFocus, cboOrder.GotFocus
+        ' Entering the order picker or any argument field makes the next Validated move focus by
+        ' itself again.
         TabOut = True
     End Sub
 End Class

@@ -73,14 +73,16 @@ Public Class ListBlockDouble
     ''' dragging does not change the selection.
     ''' </summary>
     Private Sub ListBlock_DragStart(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblNumber.MouseDown
-        ' DoDragDrop returns only when the drag has ended, so the flag is set before it starts.
+        ' DoDragDrop returns only when the drag has ended, so the flag is set before it starts, and
+        ' cleared after it, also when it ended without a drop (a click).
         Helper.Dragging = True
         sender.DoDragDrop(Me.ParentOrder, DragDropEffects.Move)
+        Helper.Dragging = False
     End Sub
 
     Private Sub ListBlock_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MyBase.DragEnter, tblListBlockDouble.DragEnter, lblNumber.DragEnter, lblOrderCode.DragEnter, lblArgument1.DragEnter, lblArgument2.DragEnter, lblArgument3.DragEnter, lblArgument4.DragEnter, lblArgument5.DragEnter, lblArgument6.DragEnter, lblArgument7.DragEnter, lblArgument8.DragEnter, lblArgument9.DragEnter, lblArgument10.DragEnter, lblArgument11.DragEnter, lblArgument12.DragEnter, lblArgument13.DragEnter, lblArgument14.DragEnter, lblArgument15.DragEnter, lblArgument16.DragEnter, lblArgument17.DragEnter, lblArgument18.DragEnter, lblArgument19.DragEnter, lblArgument20.DragEnter, lblArgument21.DragEnter, lblArgument22.DragEnter, lblArgument23.DragEnter, lblArgument24.DragEnter, lblArgument25.DragEnter, lblArgument26.DragEnter, lblArgument27.DragEnter, lblArgument28.DragEnter, lblArgument29.DragEnter, lblArgument30.DragEnter, lblArgument31.DragEnter, lblArgument32.DragEnter, lblArgument33.DragEnter, lblArgument34.DragEnter
         If Helper.Dragging Then
-            If e.Data.GetData(GetType(Order)).GetType Is GetType(Order) Then e.Effect = DragDropEffects.Move
+            If TypeOf e.Data.GetData(GetType(Order)) Is Order Then e.Effect = DragDropEffects.Move
         End If
     End Sub
 
@@ -116,7 +118,11 @@ Public Class ListBlockDouble
     End Sub
 
     Private Sub Remove_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mitRemove.Click
-        ParentOrder.ParentSheet.Remove(ParentOrder.ParentSheet.Orders.IndexOf(ParentOrder))
+        ' The right-click kept the selection, which holds this order, so all selected orders go.
+        For Each CurrentOrder As Order In Helper.SelectedOrders
+            CurrentOrder.ParentSheet.Remove(CurrentOrder.ParentSheet.Orders.IndexOf(CurrentOrder))
+        Next
+        Helper.SelectedOrders.Clear()
     End Sub
 
     Private Sub Copy_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mitCopy.Click

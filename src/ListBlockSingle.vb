@@ -69,14 +69,16 @@ Public Class ListBlockSingle
     ''' dragging does not change the selection.
     ''' </summary>
     Private Sub ListBlock_DragStart(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblNumber.MouseDown
-        ' DoDragDrop returns only when the drag has ended, so the flag is set before it starts.
+        ' DoDragDrop returns only when the drag has ended, so the flag is set before it starts, and
+        ' cleared after it, also when it ended without a drop (a click).
         Helper.Dragging = True
         sender.DoDragDrop(Me.ParentOrder, DragDropEffects.Move)
+        Helper.Dragging = False
     End Sub
 
     Private Sub ListBlock_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MyBase.DragEnter, tblListBlockSingle.DragEnter, lblNumber.DragEnter, lblOrderCode.DragEnter, lblArgument1.DragEnter, lblArgument2.DragEnter, lblArgument3.DragEnter, lblArgument4.DragEnter, lblArgument5.DragEnter, lblArgument6.DragEnter, lblArgument7.DragEnter, lblArgument8.DragEnter, lblArgument9.DragEnter, lblArgument10.DragEnter, lblArgument11.DragEnter, lblArgument12.DragEnter, lblArgument13.DragEnter, lblArgument14.DragEnter, lblArgument15.DragEnter, lblArgument16.DragEnter, lblArgument17.DragEnter
         If Helper.Dragging Then
-            If e.Data.GetData(GetType(Order)).GetType Is GetType(Order) Then e.Effect = DragDropEffects.Move
+            If TypeOf e.Data.GetData(GetType(Order)) Is Order Then e.Effect = DragDropEffects.Move
         End If
     End Sub
 
@@ -112,7 +114,11 @@ Public Class ListBlockSingle
     End Sub
 
     Private Sub Remove_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mitRemove.Click
-        ParentOrder.ParentSheet.Remove(ParentOrder.ParentSheet.Orders.IndexOf(ParentOrder))
+        ' The right-click kept the selection, which holds this order, so all selected orders go.
+        For Each CurrentOrder As Order In Helper.SelectedOrders
+            CurrentOrder.ParentSheet.Remove(CurrentOrder.ParentSheet.Orders.IndexOf(CurrentOrder))
+        Next
+        Helper.SelectedOrders.Clear()
     End Sub
 
     Private Sub Copy_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mitCopy.Click

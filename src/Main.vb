@@ -429,6 +429,9 @@ Public Class Main
     Public Sub UpdateScreen() Handles MyOrderSheet.IndexChanged, MyCurrentOrder.DoubleOrderChanged
         ' Remove the old editblock
         Me.Controls.Remove(ebEditBlock)
+        ' It is disposed once the event under way is done, since that event can be its own
+        ' (its Double or Single button).
+        If ebEditBlock IsNot Nothing Then BeginInvoke(New MethodInvoker(AddressOf ebEditBlock.Dispose))
 
         ' Turn off the view while initilizing
         olOrderList.Visible = False

@@ -40,14 +40,19 @@ Public Class Manage
         Dim strCountry As String = tvwList.SelectedNode.Parent.Name
         dbConnection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\Sheets.mdb"
         dbConnection.Open()
-        dbCommand.Connection = dbConnection
-        ' The index row is removed before its table is dropped.
-        dbCommand.CommandText = "DELETE FROM IndexTable WHERE TableName=?"
-        dbCommand.Parameters.AddWithValue("TableName", tvwList.SelectedNode.Name)
-        dbCommand.ExecuteNonQuery()
-        dbCommand.Parameters.Clear()
-        dbCommand.CommandText = "DROP TABLE " & tvwList.SelectedNode.Name
-        dbCommand.ExecuteNonQuery()
+        ' The connection is closed whether the commands succeed or fail.
+        Try
+            dbCommand.Connection = dbConnection
+            ' The index row is removed before its table is dropped.
+            dbCommand.CommandText = "DELETE FROM IndexTable WHERE TableName=?"
+            dbCommand.Parameters.AddWithValue("TableName", tvwList.SelectedNode.Name)
+            dbCommand.ExecuteNonQuery()
+            dbCommand.Parameters.Clear()
+            dbCommand.CommandText = "DROP TABLE " & tvwList.SelectedNode.Name
+            dbCommand.ExecuteNonQuery()
+        Finally
+            dbConnection.Close()
+        End Try
 
         ' LoadList rebuilds the tree with every node collapsed. The country node is looked up by
         ' the name saved before the reload and expanded again.
@@ -106,21 +111,29 @@ Public Class Manage
         dbConnection.ConnectionString = _
             "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\Sheets.mdb"
         dbConnection.Open()
-        dbCommand.Connection = dbConnection
-        ' OleDb parameters are matched by position, not by name, so the AddWithValue calls must
-        ' follow the order of the ? marks.
-        dbCommand.CommandText = "UPDATE IndexTable SET Turn=?, TableName=? WHERE TableName=?"
-        dbCommand.Parameters.AddWithValue("Turn", intTurn)
-        dbCommand.Parameters.AddWithValue("NewTableName", strNewName)
-        dbCommand.Parameters.AddWithValue("TableName", tvwList.SelectedNode.Name)
-        dbCommand.ExecuteNonQuery()
-        dbCommand.Parameters.Clear()
-        ' Table names cannot be passed as parameters. The sheet is copied into a table with the
-        ' new name and the old table is dropped, while the index row was already renamed above.
-        dbCommand.CommandText = "SELECT * INTO " & strNewName & " FROM " & tvwList.SelectedNode.Name
-        dbCommand.ExecuteNonQuery()
-        dbCommand.CommandText = "DROP TABLE " & tvwList.SelectedNode.Name
-        dbCommand.ExecuteNonQuery()
+        Try
+            dbCommand.Connection = dbConnection
+            ' OleDb parameters are matched by position, not by name, so the AddWithValue calls must
+            ' follow the order of the ? marks.
+            dbCommand.CommandText = "UPDATE IndexTable SET Turn=?, TableName=? WHERE TableName=?"
+            dbCommand.Parameters.AddWithValue("Turn", intTurn)
+            dbCommand.Parameters.AddWithValue("NewTableName", strNewName)
+            dbCommand.Parameters.AddWithValue("TableName", tvwList.SelectedNode.Name)
+            dbCommand.ExecuteNonQuery()
+            dbCommand.Parameters.Clear()
+            ' Table names cannot be passed as parameters. The sheet is copied into a table with the
+            ' new name and the old table is dropped, while the index row was already renamed above.
+            dbCommand.CommandText = "SELECT * INTO " & strNewName & " FROM " & tvwList.SelectedNode.Name
+            dbCommand.ExecuteNonQuery()
+            ' SELECT INTO creates the new table without keys, so the OrderNumber primary key is
+            ' added again here, as in mitChangeCountry_Click.
+            dbCommand.CommandText = "ALTER TABLE " & strNewName & " ADD PRIMARY KEY (OrderNumber)"
+            dbCommand.ExecuteNonQuery()
+            dbCommand.CommandText = "DROP TABLE " & tvwList.SelectedNode.Name
+            dbCommand.ExecuteNonQuery()
+        Finally
+            dbConnection.Close()
+        End Try
 
         LoadList()
         If tvwList.Nodes.Find(strCountry, True).Length > 0 Then _
@@ -141,7 +154,8 @@ Public Class Manage
         If rslt = Windows.Forms.DialogResult.OK Then
             ' The entered name must match a CountriesTable row. That row's Code becomes the new
             ' table-name prefix.
-            strFilter = "Country = '" & strNewCountryName & "'"
+            ' Single quotes are doubled for the filter expression, as in Helper.CheckIfTableExist.
+            strFilter = "Country = '" & Replace(strNewCountryName, "'", "''") & "'"
             arrMatches = CountriesTable.Select(strFilter)
             If arrMatches.Length = 0 Then
                 MessageBox.Show("Please enter a valid country name", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -163,21 +177,25 @@ Public Class Manage
             dbConnection.ConnectionString = _
                 "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\Sheets.mdb"
             dbConnection.Open()
-            dbCommand.Connection = dbConnection
-            dbCommand.CommandText = "UPDATE IndexTable SET Country=?, TableName=? WHERE TableName=?"
-            dbCommand.Parameters.AddWithValue("Country", strNewCountryName)
-            dbCommand.Parameters.AddWithValue("NewTableName", strNewName)
-            dbCommand.Parameters.AddWithValue("TableName", tvwList.SelectedNode.Name)
-            dbCommand.ExecuteNonQuery()
-            dbCommand.Parameters.Clear()
-            dbCommand.CommandText = "SELECT * INTO " & strNewName & " FROM " & tvwList.SelectedNode.Name
-            dbCommand.ExecuteNonQuery()
-            ' SELECT INTO creates the new table without keys, so the OrderNumber primary key is
-            ' added again here.
-            dbCommand.CommandText = "ALTER TABLE " & strNewName & " ADD PRIMARY KEY (OrderNumber)"
-            dbCommand.ExecuteNonQuery()
-            dbCommand.CommandText = "DROP TABLE " & tvwList.SelectedNode.Name
-            dbCommand.ExecuteNonQuery()
+            Try
+                dbCommand.Connection = dbConnection
+                dbCommand.CommandText = "UPDATE IndexTable SET Country=?, TableName=? WHERE TableName=?"
+                dbCommand.Parameters.AddWithValue("Country", strNewCountryName)
+                dbCommand.Parameters.AddWithValue("NewTableName", strNewName)
+                dbCommand.Parameters.AddWithValue("TableName", tvwList.SelectedNode.Name)
+                dbCommand.ExecuteNonQuery()
+                dbCommand.Parameters.Clear()
+                dbCommand.CommandText = "SELECT * INTO " & strNewName & " FROM " & tvwList.SelectedNode.Name
+                dbCommand.ExecuteNonQuery()
+                ' SELECT INTO creates the new table without keys, so the OrderNumber primary key is
+                ' added again here.
+                dbCommand.CommandText = "ALTER TABLE " & strNewName & " ADD PRIMARY KEY (OrderNumber)"
+                dbCommand.ExecuteNonQuery()
+                dbCommand.CommandText = "DROP TABLE " & tvwList.SelectedNode.Name
+                dbCommand.ExecuteNonQuery()
+            Finally
+                dbConnection.Close()
+            End Try
 
             LoadList()
             If tvwList.Nodes.Find(strCountry, True).Length > 0 Then _
@@ -198,6 +216,11 @@ Public Class Manage
         Try
             strInput = InputBox("Enter new game number:", "Changing Turn Sheet")
             intGame = CType(strInput, Integer)
+            ' The game takes three digits in the table name, as in the New sheet dialog.
+            If intGame < 0 Or intGame > 999 Then
+                MessageBox.Show("Valid game numbers are 0-999", "Invalid number", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
             strNewName = Strings.Left(tvwList.SelectedNode.Name, 5).ToUpper
             If intGame < 10 Then strNewName = strNewName & "0"
             If intGame < 100 Then strNewName = strNewName & "0"
@@ -222,17 +245,25 @@ Public Class Manage
         dbConnection.ConnectionString = _
             "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\Sheets.mdb"
         dbConnection.Open()
-        dbCommand.Connection = dbConnection
-        dbCommand.CommandText = "UPDATE IndexTable SET Game=?, TableName=? WHERE TableName=?"
-        dbCommand.Parameters.AddWithValue("Game", intGame)
-        dbCommand.Parameters.AddWithValue("NewTableName", strNewName)
-        dbCommand.Parameters.AddWithValue("TableName", tvwList.SelectedNode.Name)
-        dbCommand.ExecuteNonQuery()
-        dbCommand.Parameters.Clear()
-        dbCommand.CommandText = "SELECT * INTO " & strNewName & " FROM " & tvwList.SelectedNode.Name
-        dbCommand.ExecuteNonQuery()
-        dbCommand.CommandText = "DROP TABLE " & tvwList.SelectedNode.Name
-        dbCommand.ExecuteNonQuery()
+        Try
+            dbCommand.Connection = dbConnection
+            dbCommand.CommandText = "UPDATE IndexTable SET Game=?, TableName=? WHERE TableName=?"
+            dbCommand.Parameters.AddWithValue("Game", intGame)
+            dbCommand.Parameters.AddWithValue("NewTableName", strNewName)
+            dbCommand.Parameters.AddWithValue("TableName", tvwList.SelectedNode.Name)
+            dbCommand.ExecuteNonQuery()
+            dbCommand.Parameters.Clear()
+            dbCommand.CommandText = "SELECT * INTO " & strNewName & " FROM " & tvwList.SelectedNode.Name
+            dbCommand.ExecuteNonQuery()
+            ' SELECT INTO creates the new table without keys, so the OrderNumber primary key is
+            ' added again here, as in mitChangeCountry_Click.
+            dbCommand.CommandText = "ALTER TABLE " & strNewName & " ADD PRIMARY KEY (OrderNumber)"
+            dbCommand.ExecuteNonQuery()
+            dbCommand.CommandText = "DROP TABLE " & tvwList.SelectedNode.Name
+            dbCommand.ExecuteNonQuery()
+        Finally
+            dbConnection.Close()
+        End Try
 
         LoadList()
         If tvwList.Nodes.Find(strCountry, True).Length > 0 Then _
@@ -259,6 +290,8 @@ Public Class Manage
         ' column is stored as Length.
         strFilter = "TableName = '" & e.Node.Name & "'"
         arrMatches = IndexTable.Select(strFilter)
+        ' A country and game node names no sheet: only a turn node opens one.
+        If arrMatches.Length = 0 Then Exit Sub
 
         SheetInfo.Account = arrMatches(0)("Account")
         SheetInfo.Game = arrMatches(0)("Game")

@@ -11,6 +11,9 @@ Public Class NoWheelComboBox
         Dim mwe As New MouseEventArgs(e.Button, _
          e.Clicks, e.X, e.Y, 0)
         MyBase.OnMouseWheel(mwe)
+        ' A wheel that changed nothing (on the first or last item) leaves no change to put back: the
+        ' flag ends once the wheel's message is done, so it can't revert the user's next pick.
+        BeginInvoke(New MethodInvoker(Sub() _onMouseWheel = False))
     End Sub
 
     Protected Overrides Sub OnSelectedIndexChanged(ByVal e As System.EventArgs)

@@ -55,7 +55,8 @@ Public Class Options
             MessageBox.Show(sender.Text & " is not a valid value for this field.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             e.Cancel = True
             sender.Select(0, sender.Text.Length)
-        ElseIf Not sender.Text = CInt(sender.Text) Then
+        ElseIf CDbl(sender.Text) > Integer.MaxValue OrElse CDbl(sender.Text) < Integer.MinValue OrElse Not sender.Text = CInt(sender.Text) Then
+            ' A number past the Integer range is refused before CInt, which would overflow.
             MessageBox.Show(sender.Text & " is not a valid value for this field.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             e.Cancel = True
             sender.Select(0, sender.Text.Length)

@@ -294,6 +294,10 @@ Public Class Order
                 .Arguments = Me.pvtArguments.Clone
                 .Formats = Me.pvtFormats.Clone
                 .HelpTopic = Me.pvtHelpTopic
+                ' The blocks the constructor built are disposed before new ones, which show the
+                ' copied arguments, take their place.
+                .MyListBlockDouble.Dispose()
+                .MyListBlockSingle.Dispose()
                 .MyListBlockDouble = New ListBlockDouble(newOrder)
                 .MyListBlockSingle = New ListBlockSingle(newOrder)
                 .OrderCode = Me.pvtOrderCode
@@ -485,6 +489,7 @@ Public Class Order
                         End If
 
                         Dim arrResults As Array = Helper.BordersTable.Select("Location='" & strPar & "'")
+                        If arrResults.Length = 0 Then Exit Function
                         Dim arrAdjacent() As String = Split(CType(arrResults(0)("Adjacent"), String), ",")
 
                         For intNum As Integer = 0 To UBound(arrAdjacent)
@@ -522,6 +527,7 @@ Public Class Order
                         End If
 
                         Dim arrResults As Array = Helper.BordersTable.Select("Location='" & strPar & "'")
+                        If arrResults.Length = 0 Then Exit Function
                         Dim arrAdjacent() As String = Split(CType(arrResults(0)("Adjacent"), String), ",")
 
                         For intNum As Integer = 0 To UBound(arrAdjacent)
@@ -1151,7 +1157,8 @@ Public Class Order
 
         Try
 
-            If OrderName = String.Empty Then
+            ' The "-- Empty --" placeholder has no formats either, as OrderName treats it as blank.
+            If OrderName = String.Empty Or OrderName = "-- Empty --" Then
                 For x As Short = 1 To 34
                     pvtRawFormats(x) = String.Empty
                 Next
@@ -1530,6 +1537,15 @@ Public Class Order
                     cboControl.AutoCompleteCustomSource = acscAutoComplete
                 Case "CAP"
                     strAdjacent = pvtArguments(CType(CType(cboControl.Tag, Short) - 2, Short))
+                    ' With that argument empty, the combo is hidden and cleared, as for CIA.
+                    If strAdjacent = "" Then
+                        cboControl.Visible = False
+                        cboControl.Text = String.Empty
+                        lblControl.Text = String.Empty
+                        pvtArguments(CType(cboControl.Tag, Short)) = String.Empty
+                        UpdateBlocks(CType(cboControl.Tag, Short))
+                        Exit Sub
+                    End If
                     If strAdjacent.Substring(0, 1) = "x" Then strAdjacent = strAdjacent.Substring(1)
                     strQuery = "Location='" & strAdjacent & "'"
                     arrResults = Helper.BordersTable.Select(strQuery)
@@ -1553,6 +1569,15 @@ Public Class Order
                             strAdjacent = pvtArguments(CType(CType(cboControl.Tag, Short) - 3, Short))
                     End Select
 
+                    ' With that argument empty, the combo is hidden and cleared, as for CIA.
+                    If strAdjacent = "" Then
+                        cboControl.Visible = False
+                        cboControl.Text = String.Empty
+                        lblControl.Text = String.Empty
+                        pvtArguments(CType(cboControl.Tag, Short)) = String.Empty
+                        UpdateBlocks(CType(cboControl.Tag, Short))
+                        Exit Sub
+                    End If
                     If strAdjacent.Substring(0, 1) = "x" Then strAdjacent = strAdjacent.Substring(1)
                     strQuery = "Location='" & strAdjacent & "'"
                     arrResults = Helper.BordersTable.Select(strQuery)

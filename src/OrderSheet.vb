@@ -312,8 +312,9 @@ Public Class OrderSheet
     ''' count in step. An existing table is emptied and then fully rewritten.
     ''' </summary>
     Public Sub Save()
+        ' Declared outside the Try, so that Finally closes it, also after a failed command.
+        Dim MyConnection As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\Sheets.mdb")
         Try
-            Dim MyConnection As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=|DataDirectory|\Sheets.mdb")
             Dim MyCommand As OleDbCommand = MyConnection.CreateCommand
             MyConnection.Open()
 
@@ -387,8 +388,6 @@ Public Class OrderSheet
                 MyCommand.ExecuteNonQuery()
             Next
 
-            MyConnection.Close()
-
             ' HasChanges is cleared only when every insert has succeeded. Any exception leaves it
             ' set.
             HasChanges = False
@@ -404,6 +403,8 @@ Public Class OrderSheet
                             "Error",
                             MessageBoxButtons.OK,
                             MessageBoxIcon.Error)
+        Finally
+            MyConnection.Close()
         End Try
     End Sub
 

@@ -13,6 +13,13 @@ Public Class EditorTests
     <Fact>
     Public Sub EnteringAnOrderShowsItsFieldsAndChecksThem()
         Dim Editor As Main = NewSheetWindow(30)
+        ' A wheel over the order box on its first entry changes nothing, and the next pick stands.
+        Dim OrderBox As ComboBox = CType(Block(Editor).Controls.Find("cboOrder", True)(0), ComboBox)
+        OrderBox.SelectedIndex = 0
+        Run(Sub() Raise(OrderBox, "OnMouseWheel", New MouseEventArgs(MouseButtons.None, 0, 0, 0, 120)))
+        OrderBox.SelectedIndex = 2
+        Assert.Equal(2, OrderBox.SelectedIndex)
+
         TypeInto(Editor, "cboOrder", "Rail Move")
         Dim Fields As UserControl = Block(Editor)
         Assert.Equal("City", Fields.Controls.Find("lblControl1", True)(0).Text)
@@ -63,8 +70,11 @@ Public Class EditorTests
     <Fact>
     Public Sub NavigationWrapsGoesToANumberAndAltEnterAddsPastTheLast()
         Dim Editor As Main = NewSheetWindow(30)
+        Dim Left As UserControl = Block(Editor)
         Run(Sub() Editor.bniMovePreviousItem.PerformClick())
         Assert.Equal(30, Editor.MyCurrentOrder.OrderNumber)
+        ' The block of the order left is disposed.
+        Assert.True(Left.IsDisposed)
         Run(Sub() Editor.bniMoveNextItem.PerformClick())
         Assert.Equal(1, Editor.MyCurrentOrder.OrderNumber)
 
@@ -172,6 +182,7 @@ Public Class EditorTests
 
         Run(Sub() Row(0).mitInsertNew.PerformClick())
         Assert.Equal(32, Orders.Count)
+        Raise(Row(0).lblArgument1, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
         Run(Sub() Row(0).mitRemove.PerformClick())
         Assert.Same(First, Orders(0))
 
@@ -184,13 +195,28 @@ Public Class EditorTests
         Assert.Same(First, Orders(5))
         Assert.Equal(6, First.OrderNumber)
 
+        ' A click on a number ends without a drop, and text dragged in afterwards is not taken.
+        Row(5).BeginInvoke(New MethodInvoker(AddressOf EndDrag))
+        Run(Sub() Raise(Row(1).lblNumber, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+        Assert.False(Helper.Dragging)
+        Dim Text As New DragEventArgs(New DataObject("text"), 0, 0, 0, DragDropEffects.Move, DragDropEffects.None)
+        Raise(Row(2).lblNumber, "OnDragEnter", Text)
+        Assert.Equal(DragDropEffects.None, Text.Effect)
+
         Run(Sub() Raise(Row(7).lblArgument2, "OnDoubleClick", EventArgs.Empty))
         Assert.Equal(7, Editor.MyOrderSheet.Index)
 
-        ' With the last order current, Remove from a row's menu keeps the index inside the list.
+        ' With the last order current, Remove from the menu of one of two selected rows removes
+        ' both and keeps the index inside the list.
         Run(Sub() Editor.bniMoveLastItem.PerformClick())
-        Run(Sub() Row(3).mitRemove.PerformClick())
-        Assert.Equal(Enumerable.Range(1, 30), Orders.Cast(Of Order).Select(Function(o) CInt(o.OrderNumber)))
+        Dim Second As Order = CType(Orders(4), Order)
+        Raise(Row(3).lblArgument1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        ' As a Ctrl+click does.
+        Helper.SelectedOrders.Add(Second)
+        Raise(Row(4).lblArgument1, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
+        Run(Sub() Row(4).mitRemove.PerformClick())
+        Assert.Equal(Enumerable.Range(1, 29), Orders.Cast(Of Order).Select(Function(o) CInt(o.OrderNumber)))
+        Assert.Empty(Helper.SelectedOrders)
         Run(Sub() Editor.bniMoveNextItem.PerformClick())
         Assert.Equal(1, Editor.MyCurrentOrder.OrderNumber)
     End Sub

@@ -67,6 +67,8 @@ Public Class MainWindowTests
                                    Dialog.cbxLoadOnStart.Checked = True
                                    Dialog.txtAccount.Text = "12a"
                                    Leave(Dialog.txtAccount, Reply(DialogResult.OK))
+                                   Dialog.txtAccount.Text = "12345678901"
+                                   Leave(Dialog.txtAccount, Reply(DialogResult.OK))
                                    Dialog.txtAccount.Text = "12"
                                    Dialog.updGame.Text = "5"
                                    Assert.Equal(5D, Dialog.updGame.Value)
@@ -74,7 +76,7 @@ Public Class MainWindowTests
                                    Dialog.butOK.PerformClick()
                                End Sub))
         Assert.Equal("Aldoria American True", Shown)
-        Assert.Equal({"12a is not a valid value for this field."}, Messages)
+        Assert.Equal({"12a is not a valid value for this field.", "12345678901 is not a valid value for this field."}, Messages)
         Assert.Equal(90, Settings.DefaultOrders)
         Assert.Equal({12, 9}, {Settings.Account, Settings.DefaultGame})
         Assert.True(Settings.OpenLastSheet)

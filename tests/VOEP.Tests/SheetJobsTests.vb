@@ -33,6 +33,9 @@ Public Class SheetJobsTests
             OnForm(Of NewSheet)(Sub(Dialog)
                                     Dialog.cboCountry.Text = "Atlantis"
                                     Run(Sub() Dialog.butOK.PerformClick(), Reply(DialogResult.OK))
+                                    Dialog.txtAccount.Text = "12345678901"
+                                    Leave(Dialog.txtAccount, Reply(DialogResult.OK))
+                                    Dialog.txtAccount.Text = "7"
                                     Dialog.cboCountry.Text = "istria minor"
                                     Dialog.cboTech.Text = "German"
                                     ' A number typed in twice: the box shows the second.
@@ -41,7 +44,7 @@ Public Class SheetJobsTests
                                     Dialog.updTurn.Text = "12"
                                     Dialog.butOK.PerformClick()
                                 End Sub))
-        Assert.Equal({"Atlantis is not a valid value for this field."}, Messages)
+        Assert.Equal({"Atlantis is not a valid value for this field.", "12345678901 is not a valid value for this field."}, Messages)
         Dim Editor As Main = CType(MainWindow.ActiveMdiChild, Main)
         Assert.Equal(60, Editor.MyOrderSheet.Orders.Count)
         Assert.Equal("ISTRI001TP012", Editor.MyOrderSheet.TableName)
@@ -59,6 +62,8 @@ Public Class SheetJobsTests
             OnForm(Of Manage)(Sub(Dialog)
                                   Dim Turn As TreeNode = Dialog.tvwList.Nodes(0).Nodes(0)
                                   Tree = Dialog.tvwList.Nodes(0).Text & "/" & Turn.Text
+                                  ' The country and game node opens nothing.
+                                  Raise(Dialog.tvwList, "OnNodeMouseDoubleClick", New TreeNodeMouseClickEventArgs(Turn.Parent, MouseButtons.Left, 2, 0, 0))
                                   Raise(Dialog.tvwList, "OnNodeMouseDoubleClick", New TreeNodeMouseClickEventArgs(Turn, MouseButtons.Left, 2, 0, 0))
                               End Sub))
         Assert.Equal("Aldoria 1/Turn 01", Tree)
@@ -100,6 +105,21 @@ Public Class SheetJobsTests
         Return CStr(AppDomain.CurrentDomain.GetData("DataDirectory"))
     End Function
 
+    ''' <summary>
+    ''' True when the sheet's table refuses a second row with an order number it holds.
+    ''' </summary>
+    Private Function KeepsItsKey(ByVal TableName As String) As Boolean
+        Using Connection As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine(DataFolder(), "Sheets.mdb"))
+            Connection.Open()
+            Try
+                Call New Mono.Data.Sqlite.SqliteCommand("INSERT INTO " & TableName & " (OrderNumber) VALUES (1)", Connection).ExecuteNonQuery()
+                Return False
+            Catch ex As Mono.Data.Sqlite.SqliteException
+                Return True
+            End Try
+        End Using
+    End Function
+
     <Fact>
     Public Sub SaveWritesTheSheetAndRewritesItTheSecondTime()
         Dim Editor As Main = SheetWithAnOrder(30)
@@ -123,7 +143,7 @@ Public Class SheetJobsTests
                        Dialog.tvwList.SelectedNode = Dialog.tvwList.Nodes(0).Nodes(0)
                    End Sub
         Dim Note = Sub(Dialog As Manage)
-                       Names.Add(If(Dialog.tvwList.Nodes.Count = 0, "", Dialog.tvwList.Nodes(0).Text & "/" & Dialog.tvwList.Nodes(0).Nodes(0).Name))
+                       Names.Add(If(Dialog.tvwList.Nodes.Count = 0, "", Dialog.tvwList.Nodes(0).Text & "/" & Dialog.tvwList.Nodes(0).Nodes(0).Name & "/" & KeepsItsKey(Dialog.tvwList.Nodes(0).Nodes(0).Name)))
                    End Sub
         Run(Sub() MainWindowOf(Editor).mitManage.PerformClick(),
             OnForm(Of Manage)(Sub(Dialog)
@@ -139,6 +159,8 @@ Public Class SheetJobsTests
                                                                End Sub))
                                   Note(Dialog)
                                   Pick(Dialog)
+                                  Run(Sub() Dialog.mitChangeGame.PerformClick(), EnterText("1000"))
+                                  Pick(Dialog)
                                   Run(Sub() Dialog.mitChangeGame.PerformClick(), EnterText("12"))
                                   Note(Dialog)
                                   Pick(Dialog)
@@ -146,8 +168,8 @@ Public Class SheetJobsTests
                                   Note(Dialog)
                                   Dialog.Close()
                               End Sub))
-        Assert.Empty(Messages)
-        Assert.Equal({"Aldoria 1/ALDOR001TP005", "Brevania 1/BREVA001TP005", "Brevania 12/BREVA012TP005", ""}, Names)
+        Assert.Equal({"Valid game numbers are 0-999"}, Messages)
+        Assert.Equal({"Aldoria 1/ALDOR001TP005/True", "Brevania 1/BREVA001TP005/True", "Brevania 12/BREVA012TP005/True", ""}, Names)
         Assert.Empty(IndexRows())
     End Sub
 
