@@ -197,7 +197,7 @@ Module Helper
             Case "CIT"
                 'Cities start with a lowercase prefix letter, then each word starts with an uppercase letter
                 Dim lowercase() As Char
-                lowercase = CType(strValue.ToCharArray, Char())
+                lowercase = strValue.ToCharArray
                 ' Example: "XNEW YORK" becomes "xNew York". Only a space starts a new word, so
                 ' letters after a hyphen are lowered.
                 For i = 0 To UBound(lowercase)
@@ -218,7 +218,7 @@ Module Helper
             Case "PRO", "NAT"
                 'Provinces and nations use title casing
                 Dim titlecase() As Char
-                titlecase = CType(strValue.ToCharArray, Char())
+                titlecase = strValue.ToCharArray
                 ' Example: "nEW yORK" becomes "New York".
                 For i = 0 To UBound(titlecase)
                     If i = 0 Then

@@ -243,8 +243,8 @@ Public Class Order
                 MyListBlockDouble.tblListBlockDouble.ForeColor = Color.Black
             Else
                 ' Color.Empty makes the control take its colour from its parent again.
-                MyListBlockSingle.tblListBlockSingle.BackColor = CType(Nothing, Color)
-                MyListBlockDouble.tblListBlockDouble.BackColor = CType(Nothing, Color)
+                MyListBlockSingle.tblListBlockSingle.BackColor = Color.Empty
+                MyListBlockDouble.tblListBlockDouble.BackColor = Color.Empty
                 MyListBlockSingle.tblListBlockSingle.ForeColor = Color.Black
                 MyListBlockDouble.tblListBlockDouble.ForeColor = Color.Black
             End If
@@ -272,8 +272,8 @@ Public Class Order
                 MyListBlockSingle.tblListBlockSingle.ForeColor = Color.Black
                 MyListBlockDouble.tblListBlockDouble.ForeColor = Color.Black
             Else
-                MyListBlockSingle.tblListBlockSingle.BackColor = CType(Nothing, Color)
-                MyListBlockDouble.tblListBlockDouble.BackColor = CType(Nothing, Color)
+                MyListBlockSingle.tblListBlockSingle.BackColor = Color.Empty
+                MyListBlockDouble.tblListBlockDouble.BackColor = Color.Empty
                 MyListBlockSingle.tblListBlockSingle.ForeColor = Color.Black
                 MyListBlockDouble.tblListBlockDouble.ForeColor = Color.Black
             End If
@@ -323,7 +323,7 @@ Public Class Order
             ' The layout assumes a country code of at most 6 characters, and the next line assumes
             ' the same for the order code. Nothing here truncates them.
             strOutput &= strCountryCode.ToLower.PadRight(6)
-            strOutput &= pvtOrderCode.ToString.ToLower.PadRight(6)
+            strOutput &= pvtOrderCode.ToLower.PadRight(6)
 
             For intNum As Short = 1 To 34
                 ' Only arguments 1 and 2 ever get a case flag (set in OrderCode). Every other
@@ -331,9 +331,9 @@ Public Class Order
                 If pvtCaseSensitive(intNum) Then
                     ' Padding then Left makes every argument exactly 16 characters, so longer
                     ' values are cut. 34 × 16 + 32 gives a 576-character record.
-                    strOutput &= Left(pvtArguments(intNum).ToString.PadRight(16), 16)
+                    strOutput &= Left(pvtArguments(intNum).PadRight(16), 16)
                 Else
-                    strOutput &= Left(pvtArguments(intNum).ToString.ToLower.PadRight(16), 16)
+                    strOutput &= Left(pvtArguments(intNum).ToLower.PadRight(16), 16)
                 End If
             Next
             Return strOutput
@@ -401,7 +401,7 @@ Public Class Order
                     For intNum As Integer = 0 To UBound(options)
                         If strValue.ToLower = options(intNum).ToLower Then
                             IsArgValid = True
-                            strValue = options(intNum).ToString
+                            strValue = options(intNum)
                             Exit Function
                         End If
                     Next
@@ -474,7 +474,7 @@ Public Class Order
                         ' and LLP look two back and LPP three back. Both names lose a leading
                         ' lowercase "x" before the BordersTable lookup, and the value must appear
                         ' in that row's comma-separated Adjacent list.
-                        Dim intArgNum As Short = CType(intIndex - 1, Short)
+                        Dim intArgNum As Short = intIndex - 1
                         Dim strPar As String = pvtArguments(intArgNum)
 
                         If strPar = "" Then Exit Function
@@ -512,7 +512,7 @@ Public Class Order
                             strValue = Helper.CorrectCasing("PRO", strValue)
                         End If
 
-                        Dim intArgNum As Short = CType(intIndex - 1, Short)
+                        Dim intArgNum As Short = intIndex - 1
                         Dim strPar As String = pvtArguments(intArgNum)
 
                         If strPar = "" Then Exit Function
@@ -606,9 +606,9 @@ Public Class Order
                         Dim intArgNum As Short
                         Select Case strType
                             Case "CIA"
-                                intArgNum = CType(intIndex - 1, Short)
+                                intArgNum = intIndex - 1
                             Case "CAP"
-                                intArgNum = CType(intIndex - 2, Short)
+                                intArgNum = intIndex - 2
                         End Select
 
                         Dim strPar As String = pvtArguments(intArgNum)
@@ -639,7 +639,7 @@ Public Class Order
 
                 Case "CFA"
                     If Helper.CityAutoCompleteList.Contains(Helper.CorrectCasing("CIT", strValue)) Then
-                        Dim intArgNum As Short = CType(intIndex - 1, Short)
+                        Dim intArgNum As Short = intIndex - 1
                         strValue = Helper.CorrectCasing("CIT", strValue)
                         Dim strPar, strArg As String
 
@@ -707,11 +707,11 @@ Public Class Order
                     Dim intArgNum As Short
                     Select Case strType
                         Case "LLA"
-                            intArgNum = CType(intIndex - 1, Short)
+                            intArgNum = intIndex - 1
                         Case "LLP"
-                            intArgNum = CType(intIndex - 2, Short)
+                            intArgNum = intIndex - 2
                         Case "LPP"
-                            intArgNum = CType(intIndex - 3, Short)
+                            intArgNum = intIndex - 3
                     End Select
                     Dim strPar As String = pvtArguments(intArgNum)
                     Dim strArg As String
@@ -766,7 +766,7 @@ Public Class Order
                         Exit Function
                     End If
 
-                    Dim intArgNum As Short = CType(intIndex - 1, Short)
+                    Dim intArgNum As Short = intIndex - 1
 
                     Dim strPar As String = pvtArguments(intArgNum)
                     Dim strArg As String
@@ -808,7 +808,7 @@ Public Class Order
                     If Helper.ProvAutoCompleteList.Contains(Helper.CorrectCasing("PRO", strValue)) Then
                         strValue = Helper.CorrectCasing("PRO", strValue)
 
-                        Dim intArgNum As Short = CType(intIndex - 1, Short)
+                        Dim intArgNum As Short = intIndex - 1
                         Dim strPar As String = pvtArguments(intArgNum)
 
                         If strPar = "" Then Exit Function
@@ -834,7 +834,7 @@ Public Class Order
                     If Helper.SeaZoneAutoCompleteList.Contains(Helper.CorrectCasing("SZO", strValue)) Then
                         strValue = Helper.CorrectCasing("SZO", strValue)
 
-                        Dim intArgNum As Short = CType(intIndex - 1, Short)
+                        Dim intArgNum As Short = intIndex - 1
                         Dim strPar As String = pvtArguments(intArgNum)
 
                         If strPar = "" Then Exit Function
@@ -1178,7 +1178,7 @@ Public Class Order
                 pvtHelpTopic = CType(results(0)("Help"), String)
 
                 For intNum As Short = 1 To 34
-                    If CType(DBNull.Value, System.DBNull).Equals(results(0)("Arg" & intNum & "Format")) OrElse results(0)("Arg" & intNum & "Format") = "*" Then
+                    If DBNull.Value.Equals(results(0)("Arg" & intNum & "Format")) OrElse results(0)("Arg" & intNum & "Format") = "*" Then
                         ' A DBNull or "*" column keeps whatever an earlier template wrote to this
                         ' slot and is empty otherwise. The flag is reset so that the template's
                         ' mark does not carry to a later pass.
@@ -1254,10 +1254,10 @@ Public Class Order
                 Exit Sub
             End If
 
-            Dim arrOrs As Array
-            Dim parts As Array
-            Dim argCodes As Array
-            Dim argParts As Array
+            Dim arrOrs() As String
+            Dim parts() As String
+            Dim argCodes() As String
+            Dim argParts() As String
             Dim intParNum As Short
             Dim strArgs As String
             Dim strArgValue As String
@@ -1288,24 +1288,24 @@ Public Class Order
             arrOrs = Split(pvtRawFormats(intNum), "|")
             For m As Short = 0 To UBound(arrOrs)
 
-                parts = Split(CType(arrOrs(m), String), ":")
+                parts = Split(arrOrs(m), ":")
 
-                argCodes = Split(CType(parts(0), String), "&")
-                strArgs = CType(parts(1), String)
+                argCodes = Split(parts(0), "&")
+                strArgs = parts(1)
                 blnFlag = True
 
                 For i As Short = 0 To UBound(argCodes)
                     blnArgValid = False
-                    intParNum = CInt(Left(CType(argCodes(i), String), 2))
+                    intParNum = CInt(Left(argCodes(i), 2))
                     strArgValue = pvtArguments(intParNum)
-                    argParts = Split(CType(argCodes(i), String), ",")
+                    argParts = Split(argCodes(i), ",")
                     ' The two-digit argument number is cut off the first test only. Later tests in
                     ' the same condition carry no prefix.
-                    argParts(0) = Microsoft.VisualBasic.Right(CType(argParts(0), String), Len(argParts(0)) - 2)
+                    argParts(0) = Microsoft.VisualBasic.Right(argParts(0), Len(argParts(0)) - 2)
                     For h As Short = 0 To UBound(argParts)
                         ' Removes the first and last character, which are the quote marks.
-                        strParValue = Mid(CType(argParts(h), String), 2, Len(argParts(h)) - 2)
-                        Select Case Left(CType(argParts(h), String), 1)
+                        strParValue = Mid(argParts(h), 2, Len(argParts(h)) - 2)
+                        Select Case Left(argParts(h), 1)
                             Case Chr(34)
                                 If strArgValue = strParValue Then
                                     blnArgValid = True
@@ -1340,7 +1340,7 @@ Public Class Order
 
         Try
 
-            Dim arrResults, arrOptions As Array
+            Dim arrResults As Array, arrOptions() As String
             Dim intTag As Short
             Dim strQuery, strType_Orig, strOptions, strNatGroup, strContValue, strAdjacent As String
             Dim blnUseEnteredText As Boolean
@@ -1393,8 +1393,8 @@ Public Class Order
                     acscAutoComplete.Add("ALL")
                     cboControl.AutoCompleteCustomSource = acscAutoComplete
                 Case "SLO"
-                    For intNum As Short = 0 To CType(Helper.LocationAutoCompleteList.Count - 1, Short)
-                        acscAutoComplete.Add(CType(Helper.LocationAutoCompleteList(intNum), String))
+                    For intNum As Short = 0 To Helper.LocationAutoCompleteList.Count - 1
+                        acscAutoComplete.Add(Helper.LocationAutoCompleteList(intNum))
                     Next
                     acscAutoComplete.Add("STRIKE")
                     cboControl.AutoCompleteCustomSource = acscAutoComplete
@@ -1403,8 +1403,8 @@ Public Class Order
                     arrResults = Helper.ControlOptionsTable.Select(strQuery)
                     strOptions = CType(arrResults(0)(1), String)
                     arrOptions = Split(strOptions, ",")
-                    For intNum As Short = 0 To CType(UBound(arrOptions), Short)
-                        acscAutoComplete.Add(CType(arrOptions(intNum), String))
+                    For intNum As Short = 0 To UBound(arrOptions)
+                        acscAutoComplete.Add(arrOptions(intNum))
                     Next
                     cboControl.AutoCompleteCustomSource = acscAutoComplete
                 Case "NCL"
@@ -1414,9 +1414,9 @@ Public Class Order
                     arrResults = Helper.ControlOptionsTable.Select(strQuery)
                     strOptions = CType(arrResults(0)(1), String)
                     arrOptions = Split(strOptions, ",")
-                    For intNum As Short = 0 To CType(UBound(arrOptions), Short)
+                    For intNum As Short = 0 To UBound(arrOptions)
                         cboControl.Items.Add(arrOptions(intNum))
-                        acscAutoComplete.Add(CType(arrOptions(intNum), String))
+                        acscAutoComplete.Add(arrOptions(intNum))
                     Next
                     cboControl.Sorted = True
                     cboControl.AutoCompleteCustomSource = acscAutoComplete
@@ -1432,7 +1432,7 @@ Public Class Order
                     End Select
                     strQuery = "Nationality = '" & ParentSheet.Tech & "' AND Type='" & strNatGroup & "' AND TechPeriod <= " & ParentSheet.Turn
                     arrResults = Helper.TechTable.Select(strQuery)
-                    For intNum As Short = 0 To CType(UBound(arrResults), Short)
+                    For intNum As Short = 0 To UBound(arrResults)
                         cboControl.Items.Add(arrResults(intNum)(3))
                         acscAutoComplete.Add(CType(arrResults(intNum)(3), String))
                     Next
@@ -1443,7 +1443,7 @@ Public Class Order
                     ' Adjacency lists are built from the preceding argument. With that argument
                     ' empty there is nothing to offer, so the combo is hidden and its value
                     ' cleared.
-                    strAdjacent = pvtArguments(CType(CType(cboControl.Tag, Short) - 1, Short))
+                    strAdjacent = pvtArguments(CType(cboControl.Tag, Short) - 1)
 
                     If strAdjacent = "" Then
                         cboControl.Visible = False
@@ -1462,36 +1462,36 @@ Public Class Order
                     arrResults = Helper.BordersTable.Select(strQuery)
                     strOptions = CType(arrResults(0)(1), String)
                     arrOptions = Split(strOptions, ",")
-                    For intNum As Short = 0 To CType(UBound(arrOptions), Short)
-                        If strType_Orig = "CIA" And Not Helper.SeaZoneAutoCompleteList.Contains(CType(arrOptions(intNum), String)) Then
+                    For intNum As Short = 0 To UBound(arrOptions)
+                        If strType_Orig = "CIA" And Not Helper.SeaZoneAutoCompleteList.Contains(arrOptions(intNum)) Then
                             cboControl.Items.Add("x" & arrOptions(intNum))
-                            acscAutoComplete.Add("x" & CType(arrOptions(intNum), String))
-                        ElseIf strType_Orig = "CFA" And Not Helper.SeaZoneAutoCompleteList.Contains(CType(arrOptions(intNum), String)) Then
+                            acscAutoComplete.Add("x" & arrOptions(intNum))
+                        ElseIf strType_Orig = "CFA" And Not Helper.SeaZoneAutoCompleteList.Contains(arrOptions(intNum)) Then
                             cboControl.Items.Add("x" & arrOptions(intNum))
-                            acscAutoComplete.Add("x" & CType(arrOptions(intNum), String))
-                        ElseIf strType_Orig = "LLA" And Not Helper.SeaZoneAutoCompleteList.Contains(CType(arrOptions(intNum), String)) Then
+                            acscAutoComplete.Add("x" & arrOptions(intNum))
+                        ElseIf strType_Orig = "LLA" And Not Helper.SeaZoneAutoCompleteList.Contains(arrOptions(intNum)) Then
                             cboControl.Items.Add(arrOptions(intNum))
                             cboControl.Items.Add("x" & arrOptions(intNum))
-                            acscAutoComplete.Add(CType(arrOptions(intNum), String))
-                            acscAutoComplete.Add("x" & CType(arrOptions(intNum), String))
+                            acscAutoComplete.Add(arrOptions(intNum))
+                            acscAutoComplete.Add("x" & arrOptions(intNum))
                         ElseIf strType_Orig = "LOA" Or strType_Orig = "LAD" Then
                             cboControl.Items.Add(arrOptions(intNum))
-                            acscAutoComplete.Add(CType(arrOptions(intNum), String))
+                            acscAutoComplete.Add(arrOptions(intNum))
                             ' For LOA and LAD the "x" variant is offered only when the option does
                             ' not end in a digit.
-                            If IsNumeric(Microsoft.VisualBasic.Right(CType(arrOptions(intNum), String), 1)) = False Then
+                            If IsNumeric(Microsoft.VisualBasic.Right(arrOptions(intNum), 1)) = False Then
                                 cboControl.Items.Add("x" & arrOptions(intNum))
-                                acscAutoComplete.Add("x" & CType(arrOptions(intNum), String))
+                                acscAutoComplete.Add("x" & arrOptions(intNum))
                             End If
                         ElseIf strType_Orig = "NCA" Or strType_Orig = "LNA" Or strType_Orig = "PPA" Then
                             cboControl.Items.Add(arrOptions(intNum))
-                            acscAutoComplete.Add(CType(arrOptions(intNum), String))
-                        ElseIf strType_Orig = "PRA" And Not Helper.SeaZoneAutoCompleteList.Contains(CType(arrOptions(intNum), String)) Then
+                            acscAutoComplete.Add(arrOptions(intNum))
+                        ElseIf strType_Orig = "PRA" And Not Helper.SeaZoneAutoCompleteList.Contains(arrOptions(intNum)) Then
                             cboControl.Items.Add(arrOptions(intNum))
-                            acscAutoComplete.Add(CType(arrOptions(intNum), String))
-                        ElseIf (strType_Orig = "SZA" Or strType_Orig = "PSA") And Helper.SeaZoneAutoCompleteList.Contains(CType(arrOptions(intNum), String)) Then
+                            acscAutoComplete.Add(arrOptions(intNum))
+                        ElseIf (strType_Orig = "SZA" Or strType_Orig = "PSA") And Helper.SeaZoneAutoCompleteList.Contains(arrOptions(intNum)) Then
                             cboControl.Items.Add(arrOptions(intNum))
-                            acscAutoComplete.Add(CType(arrOptions(intNum), String))
+                            acscAutoComplete.Add(arrOptions(intNum))
                         End If
                     Next
                     ' Offers the predecessor itself with its "x" prefix toggled, matching the
@@ -1513,10 +1513,10 @@ Public Class Order
                         If arrResults.Length > 0 Then
                             strOptions = CType(arrResults(0)(1), String)
                             arrOptions = Split(strOptions, ",")
-                            For intNum As Short = 0 To CType(UBound(arrOptions), Short)
-                                If Not Helper.SeaZoneAutoCompleteList.Contains(CType(arrOptions(intNum), String)) Then
+                            For intNum As Short = 0 To UBound(arrOptions)
+                                If Not Helper.SeaZoneAutoCompleteList.Contains(arrOptions(intNum)) Then
                                     cboControl.Items.Add("x" & arrOptions(intNum))
-                                    acscAutoComplete.Add("x" & CType(arrOptions(intNum), String))
+                                    acscAutoComplete.Add("x" & arrOptions(intNum))
                                 End If
                             Next
                         End If
@@ -1527,16 +1527,16 @@ Public Class Order
                         If arrResults.Length <> 0 Then
                             strOptions = CType(arrResults(0)(1), String)
                             arrOptions = Split(strOptions, ",")
-                            For intNum As Short = 0 To CType(UBound(arrOptions), Short)
+                            For intNum As Short = 0 To UBound(arrOptions)
                                 cboControl.Items.Add("x" & arrOptions(intNum))
-                                acscAutoComplete.Add("x" & CType(arrOptions(intNum), String))
+                                acscAutoComplete.Add("x" & arrOptions(intNum))
                             Next
                         End If
                     End If
                     cboControl.Sorted = True
                     cboControl.AutoCompleteCustomSource = acscAutoComplete
                 Case "CAP"
-                    strAdjacent = pvtArguments(CType(CType(cboControl.Tag, Short) - 2, Short))
+                    strAdjacent = pvtArguments(CType(cboControl.Tag, Short) - 2)
                     ' With that argument empty, the combo is hidden and cleared, as for CIA.
                     If strAdjacent = "" Then
                         cboControl.Visible = False
@@ -1551,10 +1551,10 @@ Public Class Order
                     arrResults = Helper.BordersTable.Select(strQuery)
                     strOptions = CType(arrResults(0)(1), String)
                     arrOptions = Split(strOptions, ",")
-                    For intNum As Short = 0 To CType(UBound(arrOptions), Short)
-                        If Not Helper.SeaZoneAutoCompleteList.Contains(CType(arrOptions(intNum), String)) Then
+                    For intNum As Short = 0 To UBound(arrOptions)
+                        If Not Helper.SeaZoneAutoCompleteList.Contains(arrOptions(intNum)) Then
                             cboControl.Items.Add("x" & arrOptions(intNum))
-                            acscAutoComplete.Add("x" & CType(arrOptions(intNum), String))
+                            acscAutoComplete.Add("x" & arrOptions(intNum))
                         End If
                     Next
                     cboControl.Sorted = True
@@ -1564,9 +1564,9 @@ Public Class Order
 
                     Select Case strType_Orig
                         Case "LLP"
-                            strAdjacent = pvtArguments(CType(CType(cboControl.Tag, Short) - 2, Short))
+                            strAdjacent = pvtArguments(CType(cboControl.Tag, Short) - 2)
                         Case "LPP"
-                            strAdjacent = pvtArguments(CType(CType(cboControl.Tag, Short) - 3, Short))
+                            strAdjacent = pvtArguments(CType(cboControl.Tag, Short) - 3)
                     End Select
 
                     ' With that argument empty, the combo is hidden and cleared, as for CIA.
@@ -1583,62 +1583,62 @@ Public Class Order
                     arrResults = Helper.BordersTable.Select(strQuery)
                     strOptions = CType(arrResults(0)(1), String)
                     arrOptions = Split(strOptions, ",")
-                    For intNum As Short = 0 To CType(UBound(arrOptions), Short)
-                        If Not Helper.SeaZoneAutoCompleteList.Contains(CType(arrOptions(intNum), String)) Then
+                    For intNum As Short = 0 To UBound(arrOptions)
+                        If Not Helper.SeaZoneAutoCompleteList.Contains(arrOptions(intNum)) Then
                             cboControl.Items.Add(arrOptions(intNum))
-                            acscAutoComplete.Add(CType(arrOptions(intNum), String))
+                            acscAutoComplete.Add(arrOptions(intNum))
                             cboControl.Items.Add("x" & arrOptions(intNum))
-                            acscAutoComplete.Add("x" & CType(arrOptions(intNum), String))
+                            acscAutoComplete.Add("x" & arrOptions(intNum))
                         End If
                     Next
                     cboControl.Sorted = True
                     cboControl.AutoCompleteCustomSource = acscAutoComplete
                 Case "FID"
                     For intNum As Short = 1 To 50
-                        cboControl.Items.Add(CType(intNum, Object))
+                        cboControl.Items.Add(intNum)
                     Next
                 Case "NFS"
                     For intNum As Short = 0 To 50
-                        cboControl.Items.Add(CType(intNum, Object))
+                        cboControl.Items.Add(intNum)
                     Next
                 Case "NAT"
                     arrResults = Helper.CountriesTable.Select()
-                    For intNum As Short = 0 To CType(UBound(arrResults), Short)
+                    For intNum As Short = 0 To UBound(arrResults)
                         cboControl.Items.Add(arrResults(intNum)(0))
                     Next
                     cboControl.Sorted = True
                     cboControl.AutoCompleteCustomSource = Helper.CountryAutoCompleteList
                 Case "OFR"
                     For intNum As Short = 1 To 48
-                        cboControl.Items.Add(CType(intNum * 1000, Object))
+                        cboControl.Items.Add(intNum * 1000)
                     Next
                 Case "PER"
                     For intNum As Short = 5 To 50
-                        cboControl.Items.Add(CType(intNum, Object))
+                        cboControl.Items.Add(intNum)
                     Next
                 Case "TFR"
                     For intNum As Short = 1 To 11
-                        cboControl.Items.Add(CType(intNum * 1000, Object))
+                        cboControl.Items.Add(intNum * 1000)
                     Next
                 Case "COM"
                     For intNum As Short = 1 To 36
-                        cboControl.Items.Add(CType(intNum, Object))
+                        cboControl.Items.Add(intNum)
                     Next
                 Case "AIC"
                     For intNum As Short = 1 To 3
-                        cboControl.Items.Add(CType(intNum, Object))
+                        cboControl.Items.Add(intNum)
                     Next
                 Case "NTS"
                     For intNum As Short = 1 To 4
-                        cboControl.Items.Add(CType(intNum, Object))
+                        cboControl.Items.Add(intNum)
                     Next
                 Case "NAG"
                     For intNum As Short = 1 To 40
-                        cboControl.Items.Add(CType(intNum, Object))
+                        cboControl.Items.Add(intNum)
                     Next
                 Case "NBL"
                     For intNum As Short = 0 To 99
-                        cboControl.Items.Add(CType(intNum, Object))
+                        cboControl.Items.Add(intNum)
                     Next
                 Case "NFD"
                     Dim intTechLevel As Short
@@ -1656,33 +1656,33 @@ Public Class Order
                     ' Uses the same argument 1 bounds as NFD in IsArgValid. An unknown argument 1
                     ' gives an empty list.
                     For intNum As Short = 1 To intTechLevel
-                        cboControl.Items.Add(CType(intNum, Object))
+                        cboControl.Items.Add(intNum)
                     Next
                 Case "NUN"
                     For intNum As Short = 1 To 10
-                        cboControl.Items.Add(CType(intNum, Object))
+                        cboControl.Items.Add(intNum)
                     Next
                 Case "NDT"
                     For intNum As Short = 1 To 7
-                        cboControl.Items.Add(CType(intNum, Object))
+                        cboControl.Items.Add(intNum)
                     Next
                 Case "BTA"
                     For intNum As Short = 1 To 8
-                        cboControl.Items.Add(CType(intNum, Object))
+                        cboControl.Items.Add(intNum)
                     Next
                 Case "PAM"
                     For intNum As Short = 1 To 20
-                        cboControl.Items.Add(CType(intNum, Object))
+                        cboControl.Items.Add(intNum)
                     Next
                 Case "SDL"
                     For intNum As Short = 0 To 800
-                        cboControl.Items.Add(CType(intNum, Object))
+                        cboControl.Items.Add(intNum)
                     Next
             End Select
 
             ' After the lists are rebuilt, the current value is checked again with empty allowed.
             ' A value no longer valid, for example after its predecessor changed, is cleared.
-            If Not IsArgValid(CType(cboControl.Tag, Short), CType(pvtArguments(CType(cboControl.Tag, Short)), String), strType_Orig, True) Then
+            If Not IsArgValid(CType(cboControl.Tag, Short), pvtArguments(CType(cboControl.Tag, Short)), strType_Orig, True) Then
                 pvtArguments(CType(cboControl.Tag, Short)) = ""
                 UpdateBlocks(CType(cboControl.Tag, Short))
                 cboControl.Text = ""
