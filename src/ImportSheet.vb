@@ -15,7 +15,6 @@ Public Class ImportSheet
         Dim dlgReturn As DialogResult = dlgFileImport.ShowDialog(Me)
         If dlgReturn = Windows.Forms.DialogResult.OK Then
             Me.SheetInfo.ImportString = System.IO.File.ReadAllText(dlgFileImport.FileName)
-            Dim Result(34) As String
             ' Mid is 1-based: characters 1-8 hold the account, so "00001234" becomes 1234, and
             ' "00000" 0.
             SheetInfo.Account = Val(Mid(SheetInfo.ImportString, 1, 8))

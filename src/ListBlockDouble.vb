@@ -126,11 +126,10 @@ Public Class ListBlockDouble
     End Sub
 
     Private Sub Copy_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mitCopy.Click
-        Dim CurrentOrder, TempOrder As Order
+        Dim CurrentOrder As Order
         ' The clipboard is not cleared here, so repeated copies add up until the next paste.
         For Each CurrentOrder In Helper.SelectedOrders
-            TempOrder = CurrentOrder.Clone
-            Helper.Clipboard.Add(TempOrder)
+            Helper.Clipboard.Add(CurrentOrder.Clone)
         Next
     End Sub
 

@@ -152,8 +152,8 @@ Public Class MDIParent
     Private Sub mitCloseAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mitCloseAll.Click
         ' MdiChildren returns an array, so closing forms inside the loop does not disturb the
         ' iteration.
-        For Each FrmMdiChirld As Form In Me.MdiChildren
-            FrmMdiChirld.Close()
+        For Each FrmMdiChild As Form In Me.MdiChildren
+            FrmMdiChild.Close()
         Next
     End Sub
 
@@ -186,8 +186,8 @@ Public Class MDIParent
     End Sub
 
     Private Sub mitExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mitExit.Click
-        For Each FrmMdiChirld As Form In Me.MdiChildren
-            FrmMdiChirld.Close()
+        For Each FrmMdiChild As Form In Me.MdiChildren
+            FrmMdiChild.Close()
             m_ChildFormNumber -= 1
         Next
         Me.Close()

@@ -190,10 +190,10 @@ Public Class OrderSheet
             pvtCountry = Value
             If pvtCountry <> "" Then
                 Dim arrayCountry As Array
-                Dim varTemp As String = "Country = '" + pvtCountry + "'"
+                Dim strFilter As String = "Country = '" + pvtCountry + "'"
                 ' Takes the first matching row's Code. If no row matches, indexing arrayCountry(0)
                 ' throws.
-                arrayCountry = Helper.CountriesTable.Select(varTemp)
+                arrayCountry = Helper.CountriesTable.Select(strFilter)
 
                 If pvtCountryCode <> arrayCountry(0)("Code") Then
                     Me.CountryCode = arrayCountry(0)("Code")
@@ -414,21 +414,21 @@ Public Class OrderSheet
     ''' </summary>
     Public Sub Export()
         Try
-            Dim DiskSize As Short
+            Dim OrderLimit As Short
             ' The limit depends on the turn. Turns 1 to 24 allow 60 orders, 25 to 48 allow 90, and
             ' 49 and later allow 120.
             If pvtTurn < 25 Then
-                DiskSize = 60
+                OrderLimit = 60
             ElseIf pvtTurn < 49 Then
-                DiskSize = 90
+                OrderLimit = 90
             Else
-                DiskSize = 120
+                OrderLimit = 120
             End If
 
             ' Double orders count twice. For example, 55 orders with 6 doubles make 61, which
             ' exceeds 60 on turn 10.
-            If Orders.Count + CountDoubleOrders() > DiskSize Then
-                MessageBox.Show("You have entered " + CStr(Orders.Count + CountDoubleOrders()) + " orders. You can only submit " + CStr(DiskSize) + " orders in Tech Period " + CStr(pvtTurn) + ".", _
+            If Orders.Count + CountDoubleOrders() > OrderLimit Then
+                MessageBox.Show("You have entered " + CStr(Orders.Count + CountDoubleOrders()) + " orders. You can only submit " + CStr(OrderLimit) + " orders in Tech Period " + CStr(pvtTurn) + ".", _
                                             "Error", _
                                             MessageBoxButtons.OK, _
                                             MessageBoxIcon.Error)
@@ -536,29 +536,23 @@ Public Class OrderSheet
             Dim intSource As Short = Orders.IndexOf(SourceOrder)
             Dim intTarget As Short = Orders.IndexOf(TargetOrder)
 
-            Dim Temp As Order
             Dim i As Short
 
             ' When source equals target, neither loop runs and the list is unchanged.
             If intSource < intTarget Then
                 ' Move down
-                Temp = SourceOrder
-
                 For i = intSource To intTarget - 1
                     Orders(i) = Orders(i + 1)
                 Next
 
-                Orders(intTarget) = Temp
+                Orders(intTarget) = SourceOrder
             Else
                 ' Move up
-
-                Temp = SourceOrder
-
                 For i = intSource To intTarget + 1 Step -1
                     Orders(i) = Orders(i - 1)
                 Next
 
-                Orders(intTarget) = Temp
+                Orders(intTarget) = SourceOrder
             End If
 
             Renumber()
