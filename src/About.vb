@@ -2,7 +2,7 @@ Public NotInheritable Class About
 
 #Region "Methods"
 
-    Private Sub AboutBox1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Private Sub About_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles MyBase.Load
 
         ' Set the title of the form.

@@ -236,7 +236,7 @@ Public Class MDIParent
         About.ShowDialog(Me)
     End Sub
 
-    Private Sub DisclaimerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mitDisclaimer.Click
+    Private Sub mitDisclaimer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mitDisclaimer.Click
         MessageBox.Show(My.Settings.DisclaimerText, _
                                    "Disclaimer", MessageBoxButtons.OK, _
                                    MessageBoxIcon.Asterisk)

@@ -89,10 +89,10 @@ Public Class Main
 
     End Sub
 
-    Private Sub Main_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub Main_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
-        ' Name:        Main_KeyPress
+        ' Name:        Main_KeyDown
         ' Inputs:      None
         ' Returns:     None
         ' Description: Sets a global if the shift key is pressed
