@@ -31,6 +31,10 @@ Public Class MDIParent
         ' last sheet.
         CreateHelper()
         InitOptions()
+        ' Under Mono "Game: 12" is wider than the label's designed 70 pixels, and the label wraps it
+        ' at the space, showing only "Game:". It is widened to fit the widest game, 999; on Windows
+        ' that fits already, so the label keeps its designed width.
+        sblGame.Width = Math.Max(sblGame.Width, TextRenderer.MeasureText("Game: 999", sblGame.Font).Width + sblGame.Padding.Horizontal)
         'Open last sheet option if not nothing
         If My.Settings.OpenLastSheet AndAlso _
             Not IsNothing(My.Settings.LastSheet) AndAlso CheckIfTableExist(My.Settings.LastSheet) Then

@@ -42,14 +42,17 @@ Public Class SheetJobsTests
                                     Dialog.updTurn.Text = "9"
                                     Assert.Equal(9D, Dialog.updTurn.Value)
                                     Dialog.updTurn.Text = "12"
+                                    Dialog.updGame.Text = "123"
                                     Dialog.butOK.PerformClick()
                                 End Sub))
         Assert.Equal({"Atlantis is not a valid value for this field.", "12345678901 is not a valid value for this field."}, Messages)
         Dim Editor As Main = CType(MainWindow.ActiveMdiChild, Main)
         Assert.Equal(60, Editor.MyOrderSheet.Orders.Count)
-        Assert.Equal("ISTRI001TP012", Editor.MyOrderSheet.TableName)
-        Assert.Equal({"Country: Istria Minor", "Game: 1", "Turn: 12", "Tech: German"},
+        Assert.Equal("ISTRI123TP012", Editor.MyOrderSheet.TableName)
+        Assert.Equal({"Country: Istria Minor", "Game: 123", "Turn: 12", "Tech: German"},
                      {MainWindow.sblCountry.Text, MainWindow.sblGame.Text, MainWindow.sblTurn.Text, MainWindow.sblTech.Text})
+        ' The game label is wide enough for its text, which would otherwise wrap and lose the number.
+        Assert.InRange(TextRenderer.MeasureText(MainWindow.sblGame.Text, MainWindow.sblGame.Font).Width, 0, MainWindow.sblGame.Width)
         Assert.Equal(Editor.MyOrderSheet.TableName, Settings.LastSheet)
     End Sub
 
