@@ -12,6 +12,9 @@ Module Helper
 
     Public ValidationError As Boolean
     Public Dragging As Boolean
+    ' The order whose drag is under way. Under Mono the first click on a number after a drag drops
+    ' that earlier drag's order again, on the row clicked; such a drop is not taken.
+    Public DraggedOrder As Order
 
     Public ShiftPressed As Boolean
     ' True while a Tab (or an Enter turned into one) is handled: only then does a field's Validated

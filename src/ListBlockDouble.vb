@@ -73,11 +73,12 @@ Public Class ListBlockDouble
     ''' dragging does not change the selection.
     ''' </summary>
     Private Sub ListBlock_DragStart(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblNumber.MouseDown
-        ' DoDragDrop returns only when the drag has ended, so the flag is set before it starts, and
-        ' cleared after it, also when it ended without a drop (a click).
+        ' The flag is set before the drag starts. A drop clears it in ListBlock_DragDrop; a drag that
+        ' ended without one (a click) is cleared here. Under Mono the drop can arrive after DoDragDrop
+        ' has returned Move, so the flag is cleared here only when nothing was dropped.
         Helper.Dragging = True
-        sender.DoDragDrop(Me.ParentOrder, DragDropEffects.Move)
-        Helper.Dragging = False
+        Helper.DraggedOrder = Me.ParentOrder
+        If sender.DoDragDrop(Me.ParentOrder, DragDropEffects.Move) = DragDropEffects.None Then Helper.Dragging = False
     End Sub
 
     Private Sub ListBlock_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MyBase.DragEnter, tblListBlockDouble.DragEnter, lblNumber.DragEnter, lblOrderCode.DragEnter, lblArgument1.DragEnter, lblArgument2.DragEnter, lblArgument3.DragEnter, lblArgument4.DragEnter, lblArgument5.DragEnter, lblArgument6.DragEnter, lblArgument7.DragEnter, lblArgument8.DragEnter, lblArgument9.DragEnter, lblArgument10.DragEnter, lblArgument11.DragEnter, lblArgument12.DragEnter, lblArgument13.DragEnter, lblArgument14.DragEnter, lblArgument15.DragEnter, lblArgument16.DragEnter, lblArgument17.DragEnter, lblArgument18.DragEnter, lblArgument19.DragEnter, lblArgument20.DragEnter, lblArgument21.DragEnter, lblArgument22.DragEnter, lblArgument23.DragEnter, lblArgument24.DragEnter, lblArgument25.DragEnter, lblArgument26.DragEnter, lblArgument27.DragEnter, lblArgument28.DragEnter, lblArgument29.DragEnter, lblArgument30.DragEnter, lblArgument31.DragEnter, lblArgument32.DragEnter, lblArgument33.DragEnter, lblArgument34.DragEnter
@@ -87,7 +88,8 @@ Public Class ListBlockDouble
     End Sub
 
     Private Sub ListBlock_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles MyBase.DragDrop, tblListBlockDouble.DragDrop, lblNumber.DragDrop, lblOrderCode.DragDrop, lblArgument1.DragDrop, lblArgument2.DragDrop, lblArgument3.DragDrop, lblArgument4.DragDrop, lblArgument5.DragDrop, lblArgument6.DragDrop, lblArgument7.DragDrop, lblArgument8.DragDrop, lblArgument9.DragDrop, lblArgument10.DragDrop, lblArgument11.DragDrop, lblArgument12.DragDrop, lblArgument13.DragDrop, lblArgument14.DragDrop, lblArgument15.DragDrop, lblArgument16.DragDrop, lblArgument17.DragDrop, lblArgument18.DragDrop, lblArgument19.DragDrop, lblArgument20.DragDrop, lblArgument21.DragDrop, lblArgument22.DragDrop, lblArgument23.DragDrop, lblArgument24.DragDrop, lblArgument25.DragDrop, lblArgument26.DragDrop, lblArgument27.DragDrop, lblArgument28.DragDrop, lblArgument29.DragDrop, lblArgument30.DragDrop, lblArgument31.DragDrop, lblArgument32.DragDrop, lblArgument33.DragDrop, lblArgument34.DragDrop
-        If Helper.Dragging Then
+        ' Only a drop of the order whose drag is under way moves it (see Helper.DraggedOrder).
+        If Helper.Dragging AndAlso e.Data.GetData(GetType(Order)) Is Helper.DraggedOrder Then
             Dim Order As Order = e.Data.GetData(GetType(Order))
             ParentOrder.ParentSheet.MoveOrderTo(Order, ParentOrder)
             ParentOrder.ParentSheet.HasChanges = True

@@ -186,18 +186,22 @@ Public Class EditorTests
         Run(Sub() Row(0).mitRemove.PerformClick())
         Assert.Same(First, Orders(0))
 
-        ' While the drag from the number lasts, the order is dropped on the sixth row.
-        Row(5).BeginInvoke(New MethodInvoker(Sub()
-                                                 Raise(Row(5).lblNumber, "OnDragDrop", New DragEventArgs(New DataObject(First), 0, 0, 0, DragDropEffects.Move, DragDropEffects.Move))
-                                                 EndDrag()
-                                             End Sub))
+        ' The drag from the number ends with a drop, which reaches the sixth row afterwards, as
+        ' it often does under Mono.
+        Row(5).BeginInvoke(New MethodInvoker(Sub() EndDrag(True)))
         Run(Sub() Raise(Row(0).lblNumber, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+        Raise(Row(5).lblNumber, "OnDragDrop", New DragEventArgs(New DataObject(First), 0, 0, 0, DragDropEffects.Move, DragDropEffects.Move))
         Assert.Same(First, Orders(5))
         Assert.Equal(6, First.OrderNumber)
 
-        ' A click on a number ends without a drop, and text dragged in afterwards is not taken.
-        Row(5).BeginInvoke(New MethodInvoker(AddressOf EndDrag))
+        ' A click on a number ends without a drop. Mono drops the order of the drag before on the
+        ' row clicked; that is not taken, nor is text dragged in afterwards.
+        Row(5).BeginInvoke(New MethodInvoker(Sub()
+                                                 Raise(Row(1).lblNumber, "OnDragDrop", New DragEventArgs(New DataObject(First), 0, 0, 0, DragDropEffects.Move, DragDropEffects.Move))
+                                                 EndDrag()
+                                             End Sub))
         Run(Sub() Raise(Row(1).lblNumber, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+        Assert.Same(First, Orders(5))
         Assert.False(Helper.Dragging)
         Dim Text As New DragEventArgs(New DataObject("text"), 0, 0, 0, DragDropEffects.Move, DragDropEffects.None)
         Raise(Row(2).lblNumber, "OnDragEnter", Text)

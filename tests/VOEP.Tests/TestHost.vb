@@ -237,11 +237,17 @@ Friend Module TestHost
     End Sub
 
     ''' <summary>
-    ''' Ends Mono's drag loop, as releasing the mouse button does.
+    ''' Ends Mono's drag loop, as releasing the mouse button does; with Dropped, as over a row that
+    ''' takes the order, so that DoDragDrop answers Move.
     ''' </summary>
-    Public Sub EndDrag()
+    Public Sub EndDrag(Optional ByVal Dropped As Boolean = False)
         Dim Dnd As Object = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("Dnd", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
-        Dnd.GetType.GetField("tracking", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(Dnd, False)
+        Dim Field = Function(Name As String) Dnd.GetType.GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Field("tracking").SetValue(Dnd, False)
+        If Dropped Then
+            Field("dropped").SetValue(Dnd, True)
+            Field("drag_event").SetValue(Dnd, New DragEventArgs(Nothing, 0, 0, 0, DragDropEffects.Move, DragDropEffects.Move))
+        End If
     End Sub
 
     ''' <summary>
